@@ -1,0 +1,139 @@
+Imports System.IO
+
+Public Class Dialog4
+    ''' <summary>
+    ''' Entry 0 prefixes the release date, 1 and 2 are window titles; "stringsN" lines overwrite
+    ''' them by index.
+    ''' </summary>
+    Public strings() As String = {"Released: ", "Update Configurable USB Loader", "Update Configurator"}
+    Private loaded As Boolean = False
+
+    Private Sub F3KeyDown(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles Me.KeyDown
+        If (e.KeyCode = Keys.F3) Then
+            ' Reached from any focused control because KeyPreview is on.
+            Form1.WhatsNewToggle(Me, Nothing)
+        End If
+    End Sub
+
+    Private Sub OK_Button_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles OK_Button.Click
+        Me.DialogResult = System.Windows.Forms.DialogResult.OK
+        Me.Close()
+    End Sub
+
+    Private Sub Cancel_Button_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Cancel_Button.Click
+        Me.DialogResult = System.Windows.Forms.DialogResult.Cancel
+        Me.Close()
+    End Sub
+
+    Private Sub versions_SelectedIndexChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles versions.SelectedIndexChanged
+        Dim rel As Release = CType(versions.SelectedItem, Release)
+        If rel IsNot Nothing Then
+            notes.Text = strings(0) & rel.rdate & vbCrLf & rel.notes
+        End If
+    End Sub
+
+    Public Sub Initialise()
+        ' The file is read at most once per dialog, since loaded is set below even when no file
+        ' exists.
+        If Not loaded Then
+            ' First file found wins: startup folder, then languages, then cdbs.
+            Dim strngFilename As String = Path.Combine(Application.StartupPath, "update.cdb")
+            If Not File.Exists(strngFilename) Then
+                strngFilename = Path.Combine(Application.StartupPath, "languages\update.cdb")
+            End If
+            If Not File.Exists(strngFilename) Then
+                strngFilename = Path.Combine(Application.StartupPath, "cdbs\update.cdb")
+            End If
+            If File.Exists(strngFilename) Then
+                Dim objReader As New System.IO.StreamReader(strngFilename)
+                Dim line As String = objReader.ReadLine()
+                Do Until line Is Nothing
+                    ' allow for some weird chars
+                    line = line.Replace("%%", "{p}").Replace("%\", "{b}").Replace("%|", "{v}").Replace("%#", "{h}")
+                    ' check for comment char and strip from end of line 
+                    Dim i As Integer = line.IndexOf("#"c)
+                    ' Escapes are already placeholders here, so "%#" survives this cut and comes
+                    ' back as "#".
+                    If i >= 0 Then
+                        line = line.Substring(0, i).Trim()
+                    Else
+                        line = line.Trim()
+                    End If
+                    ' divide line into control name etc and text
+                    i = line.IndexOf("|"c)
+                    If i > 0 Then
+                        Dim j As Integer = line.IndexOf("|"c, i + 1)
+                        Dim fname As String = line.Substring(0, i).Trim()
+                        Dim ttip As String
+                        Dim btext As String
+                        If j > 0 Then
+                            ' Backslash becomes a line break before "{b}" is restored, so "a\b%\c"
+                            ' yields "a", a new line, then "b\c".
+                            ttip = line.Substring(i + 1, j - i - 1).Trim().Replace("\", vbCrLf).Replace("{p}", "%").Replace("{b}", "\").Replace("{v}", "|").Replace("{h}", "#")
+                            btext = line.Substring(j + 1).Trim().Replace("\", vbCrLf).Replace("{p}", "%").Replace("{b}", "\").Replace("{v}", "|").Replace("{h}", "#")
+                        Else
+                            ttip = line.Substring(i + 1).Trim().Replace("\", vbCrLf).Replace("{p}", "%").Replace("{b}", "\").Replace("{v}", "|").Replace("{h}", "#")
+                            btext = ""
+                        End If
+                        If fname.StartsWith("strings") Then
+                            i = Integer.Parse(fname.Substring(7))
+                            If i >= 0 AndAlso i < strings.Length Then
+                                ' Quotes let a string keep leading or trailing spaces that the
+                                ' trims above remove.
+                                strings(i) = ttip.Trim(""""c)
+                            End If
+                        ElseIf Not fname.StartsWith("F") Then
+                            Dim vis As Control = findControl(fname, Me)
+                            If vis IsNot Nothing Then
+                                ToolTips.SetToolTip(vis, ttip)
+                                ' With a second bar the text is always replaced, so "name|tip|"
+                                ' clears it while "name|tip" leaves it.
+                                If j > 0 Then
+                                    vis.Text = btext
+                                End If
+                            End If
+                        End If
+                    End If
+                    line = objReader.ReadLine()
+                Loop
+                objReader.Close()
+            End If
+        End If
+        loaded = True
+    End Sub
+
+    ''' <summary>
+    ''' Depth-first, case-sensitive name match that can return the form itself; the first hit wins.
+    ''' </summary>
+    Private Function findControl(ByVal str As String, ByVal cont As Control) As Control
+        If cont.Name.Equals(str) Then
+            Return cont
+        End If
+        For Each con As Control In cont.Controls
+            Dim vis As Control = findControl(str, con)
+            If vis IsNot Nothing Then
+                Return vis
+            End If
+        Next
+        Return Nothing
+    End Function
+
+    Private Sub Dialog4_Resize(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.Resize
+        ' Grows controls by how far the form exceeds its 410x260 minimum; at width 510, notes
+        ' becomes 364 wide.
+        notes.Width = Me.Width - 410 + 264
+        notes.Height = Me.Height - 260 + 172
+        versions.Height = Me.Height - 260 + 173
+    End Sub
+
+    Public Sub ModeChange(ByVal mode As Boolean)
+        If mode Then
+            Me.Text = strings(2)
+            metacb.Visible = False
+        Else
+            Me.Text = strings(1)
+            metacb.Visible = True
+        End If
+    End Sub
+
+End Class
