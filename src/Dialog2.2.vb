@@ -6,10 +6,6 @@ Imports System.IO
 Partial Class Dialog2
     Inherits System.Windows.Forms.Form
 
-    Private count_2D As Integer
-    Private count_3D As Integer
-    Private count_Disc As Integer
-    Private count_Full As Integer
 
     Private Sub ButtonAll_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ButtonAll.Click
         ' One writer collects the report for every row, and the result is shown once at the end.

@@ -66,4 +66,11 @@ Partial Class Dialog2
     Friend WithEvents column_disc As System.Windows.Forms.DataGridViewCheckBoxColumn
     Friend WithEvents column_full As System.Windows.Forms.DataGridViewCheckBoxColumn
     Friend WithEvents ButtonDeleteSurplus As System.Windows.Forms.Button
+    ' Placeholders so the build passes; the covers wizard issue writes them.
+    Private Sub InitializeComponent()
+    End Sub
+    Private Sub DownloadCovers(ByVal row As DataGridViewRow, ByVal types() As Boolean, ByVal stw As IO.StringWriter)
+    End Sub
+    Private Sub UpdateCounts(ByVal refresh As Boolean)
+    End Sub
 End Class

@@ -138,22 +138,22 @@ Public Class Dialog5
                 New DisplayText(324, 96, 252, 24, "Info Text", TO_gui_text_color_info))
 
             window_base.Controls.Add( _
-                New DisplayButton2(324, 128, 252, 24, TO_gui_text_color_button, DisplayButton2.DBType.button, "Button", if_button))
+                New DisplayButton2(324, 128, 252, 24, TO_gui_text_color_button, DisplayButton2.DBType.standard, "Button", if_button))
             window_base.Controls.Add( _
                 New DisplayButton2(324, 160, 252, 24, TO_gui_text_color_checkbox, DisplayButton2.DBType.checkbox, "Checkbox", if_checkbox))
             window_base.Controls.Add( _
-                New DisplayButton2(324, 192, 252, 24, TO_gui_text_color_radio, DisplayButton2.DBType.radio1, "Radio 1", if_radio))
+                New DisplayButton2(324, 192, 252, 24, TO_gui_text_color_radio, DisplayButton2.DBType.radio, "Radio 1", if_radio))
             window_base.Controls.Add( _
-                New DisplayButton2(324, 224, 252, 24, TO_gui_text_color_radio, DisplayButton2.DBType.radio1, "Radio 2", if_radio))
+                New DisplayButton2(324, 224, 252, 24, TO_gui_text_color_radio, DisplayButton2.DBType.radio, "Radio 2", if_radio))
 
             window_base.Controls.Add( _
                 New DisplayButton2(348, 256, 204, 24, TO_gui_text_color_button, DisplayButton2.DBType.list, "List", if_button))
 
             ' The arrows sit on either side of the list: 324+24 = 348 for the list start.
             window_base.Controls.Add( _
-                New DisplayButton2(324, 256, 24, 24, TO_gui_text_color_button, DisplayButton2.DBType.button, "<", if_button))
+                New DisplayButton2(324, 256, 24, 24, TO_gui_text_color_button, DisplayButton2.DBType.standard, "<", if_button))
             window_base.Controls.Add( _
-                New DisplayButton2(556, 256, 24, 24, TO_gui_text_color_button, DisplayButton2.DBType.button, ">", if_button))
+                New DisplayButton2(556, 256, 24, 24, TO_gui_text_color_button, DisplayButton2.DBType.standard, ">", if_button))
 
 
             w2.Controls.Add( _
@@ -162,21 +162,21 @@ Public Class Dialog5
                 New DisplayText(68, 96, 144, 24, "Info Text", TO_gui_text_color_info))
 
             w2.Controls.Add( _
-                New DisplayButton2(68, 128, 144, 24, TO_gui_text_color_button, DisplayButton2.DBType.button, "Button", if_button))
+                New DisplayButton2(68, 128, 144, 24, TO_gui_text_color_button, DisplayButton2.DBType.standard, "Button", if_button))
             w2.Controls.Add( _
                 New DisplayButton2(68, 160, 144, 24, TO_gui_text_color_checkbox, DisplayButton2.DBType.checkbox, "Checkbox", if_checkbox))
             w2.Controls.Add( _
-                New DisplayButton2(68, 192, 144, 24, TO_gui_text_color_radio, DisplayButton2.DBType.radio1, "Radio 1", if_radio))
+                New DisplayButton2(68, 192, 144, 24, TO_gui_text_color_radio, DisplayButton2.DBType.radio, "Radio 1", if_radio))
             w2.Controls.Add( _
-                New DisplayButton2(68, 224, 144, 24, TO_gui_text_color_radio, DisplayButton2.DBType.radio1, "Radio 2", if_radio))
+                New DisplayButton2(68, 224, 144, 24, TO_gui_text_color_radio, DisplayButton2.DBType.radio, "Radio 2", if_radio))
 
             w2.Controls.Add( _
                 New DisplayButton2(92, 256, 96, 24, TO_gui_text_color_button, DisplayButton2.DBType.list, "List", if_button))
 
             w2.Controls.Add( _
-                New DisplayButton2(68, 256, 24, 24, TO_gui_text_color_button, DisplayButton2.DBType.button, "<", if_button))
+                New DisplayButton2(68, 256, 24, 24, TO_gui_text_color_button, DisplayButton2.DBType.standard, "<", if_button))
             w2.Controls.Add( _
-                New DisplayButton2(188, 256, 24, 24, TO_gui_text_color_button, DisplayButton2.DBType.button, ">", if_button))
+                New DisplayButton2(188, 256, 24, 24, TO_gui_text_color_button, DisplayButton2.DBType.standard, ">", if_button))
 
             window_base.Controls.Add(w2)
 
@@ -193,39 +193,39 @@ Public Class Dialog5
                 New DisplayText(170, 50, 200, 30, "Info Text", TO_gui_text_color_info))
 
             w2.Controls.Add( _
-                New DisplayButton2(170, 90, 200, 30, TO_gui_text_color_button, DisplayButton2.DBType.button, "Button", if_button))
+                New DisplayButton2(170, 90, 200, 30, TO_gui_text_color_button, DisplayButton2.DBType.standard, "Button", if_button))
             w2.Controls.Add( _
                 New DisplayButton2(170, 130, 200, 30, TO_gui_text_color_checkbox, DisplayButton2.DBType.checkbox, "Checkbox", if_checkbox))
             w2.Controls.Add( _
-                New DisplayButton2(170, 170, 200, 30, TO_gui_text_color_radio, DisplayButton2.DBType.radio1, "Radio 1", if_radio))
+                New DisplayButton2(170, 170, 200, 30, TO_gui_text_color_radio, DisplayButton2.DBType.radio, "Radio 1", if_radio))
             w2.Controls.Add( _
-                New DisplayButton2(170, 210, 200, 30, TO_gui_text_color_radio, DisplayButton2.DBType.radio1, "Radio 2", if_radio))
+                New DisplayButton2(170, 210, 200, 30, TO_gui_text_color_radio, DisplayButton2.DBType.radio, "Radio 2", if_radio))
 
             w2.Controls.Add( _
                 New DisplayButton2(200, 250, 140, 30, TO_gui_text_color_button, DisplayButton2.DBType.list, "List", if_button))
 
             w2.Controls.Add( _
-                New DisplayButton2(170, 250, 30, 30, TO_gui_text_color_button, DisplayButton2.DBType.button, "<", if_button))
+                New DisplayButton2(170, 250, 30, 30, TO_gui_text_color_button, DisplayButton2.DBType.standard, "<", if_button))
             w2.Controls.Add( _
-                New DisplayButton2(340, 250, 30, 30, TO_gui_text_color_button, DisplayButton2.DBType.button, ">", if_button))
+                New DisplayButton2(340, 250, 30, 30, TO_gui_text_color_button, DisplayButton2.DBType.standard, ">", if_button))
 
             window_popup.Controls.Add(w2)
 
-            button_main = New DisplayButton(TO_gui_button_main, DisplayButton.DBType.normal, "Main", if_main)
+            button_main = New DisplayButton(TO_gui_button_main, DisplayButton.DBType.standard, "Main", if_main)
             PictureBox1.Controls.Add(button_main)
-            button_settings = New DisplayButton(TO_gui_button_settings, DisplayButton.DBType.normal, "Settings", if_settings)
+            button_settings = New DisplayButton(TO_gui_button_settings, DisplayButton.DBType.standard, "Settings", if_settings)
             PictureBox1.Controls.Add(button_settings)
-            button_quit = New DisplayButton(TO_gui_button_quit, DisplayButton.DBType.normal, "Quit", if_quit)
+            button_quit = New DisplayButton(TO_gui_button_quit, DisplayButton.DBType.standard, "Quit", if_quit)
             PictureBox1.Controls.Add(button_quit)
-            button_style = New DisplayButton(TO_gui_button_style, DisplayButton.DBType.normal, "Style", if_style)
+            button_style = New DisplayButton(TO_gui_button_style, DisplayButton.DBType.standard, "Style", if_style)
             PictureBox1.Controls.Add(button_style)
-            button_view = New DisplayButton(TO_gui_button_view, DisplayButton.DBType.normal, "View", if_view)
+            button_view = New DisplayButton(TO_gui_button_view, DisplayButton.DBType.standard, "View", if_view)
             PictureBox1.Controls.Add(button_view)
-            button_sort = New DisplayButton(TO_gui_button_sort, DisplayButton.DBType.normal, "Sort", if_sort)
+            button_sort = New DisplayButton(TO_gui_button_sort, DisplayButton.DBType.standard, "Sort", if_sort)
             PictureBox1.Controls.Add(button_sort)
-            button_filter = New DisplayButton(TO_gui_button_filter, DisplayButton.DBType.normal, "Filter", if_filter)
+            button_filter = New DisplayButton(TO_gui_button_filter, DisplayButton.DBType.standard, "Filter", if_filter)
             PictureBox1.Controls.Add(button_filter)
-            button_favorites = New DisplayButton(TO_gui_button_favorites, DisplayButton.DBType.favorites, "Favorites", if_favorites)
+            button_favorites = New DisplayButton(TO_gui_button_favorites, DisplayButton.DBType.checkbox, "Favorites", if_favorites)
             PictureBox1.Controls.Add(button_favorites)
 
             ' Windows are added after the buttons. Paint walks Controls in order, so the windows
