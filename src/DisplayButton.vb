@@ -26,7 +26,7 @@ Class DisplayButton
 
     Public Sub New(ByRef optbut As OptionButton, ByVal type As DBType, ByVal text As String, ByRef ifile As ImageFile)
         MyBase.New()
-        Me.type = DBType.standard
+        Me.type = type
         state = DBstate.unchecked
         setstyles()
         ' A transparent BackColor is only accepted because setstyles has already enabled

@@ -25,6 +25,14 @@ Partial Class Form1
         Me.MenuStrip1 = New System.Windows.Forms.MenuStrip
         Me.MenuFile = New System.Windows.Forms.ToolStripMenuItem
         Me.MenuExit = New System.Windows.Forms.ToolStripMenuItem
+        Me.MenuTools = New System.Windows.Forms.ToolStripMenuItem
+        Me.MenuCovers = New System.Windows.Forms.ToolStripMenuItem
+        Me.MenuOverlay = New System.Windows.Forms.ToolStripMenuItem
+        Me.MenuGuiMenu = New System.Windows.Forms.ToolStripMenuItem
+        Me.MenuLayout = New System.Windows.Forms.ToolStripMenuItem
+        Me.MenuProfiles = New System.Windows.Forms.ToolStripMenuItem
+        Me.MenuUpdateLoader = New System.Windows.Forms.ToolStripMenuItem
+        Me.MenuUpdateConfigurator = New System.Windows.Forms.ToolStripMenuItem
         Me.MenuHelp = New System.Windows.Forms.ToolStripMenuItem
         Me.MenuWhatsNew = New System.Windows.Forms.ToolStripMenuItem
         Me.Tabs = New System.Windows.Forms.TabControl
@@ -49,11 +57,20 @@ Partial Class Form1
         '
         'MenuStrip1
         '
-        Me.MenuStrip1.Items.AddRange(New System.Windows.Forms.ToolStripItem() {Me.MenuFile, Me.MenuHelp})
+        Me.MenuStrip1.Items.AddRange(New System.Windows.Forms.ToolStripItem() {Me.MenuFile, Me.MenuTools, Me.MenuHelp})
         Me.MenuStrip1.Name = "MenuStrip1"
         Me.MenuFile.DropDownItems.AddRange(New System.Windows.Forms.ToolStripItem() {Me.MenuExit})
         Me.MenuFile.Text = "&File"
         Me.MenuExit.Text = "E&xit"
+        Me.MenuTools.DropDownItems.AddRange(New System.Windows.Forms.ToolStripItem() {Me.MenuCovers, Me.MenuOverlay, Me.MenuGuiMenu, Me.MenuLayout, Me.MenuProfiles, Me.MenuUpdateLoader, Me.MenuUpdateConfigurator})
+        Me.MenuTools.Text = "&Tools"
+        Me.MenuCovers.Text = "&Covers..."
+        Me.MenuOverlay.Text = "&Overlay..."
+        Me.MenuGuiMenu.Text = "&GUI menu..."
+        Me.MenuLayout.Text = "&Layout..."
+        Me.MenuProfiles.Text = "&Profiles..."
+        Me.MenuUpdateLoader.Text = "Update &loader..."
+        Me.MenuUpdateConfigurator.Text = "Update &configurator..."
         Me.MenuHelp.DropDownItems.AddRange(New System.Windows.Forms.ToolStripItem() {Me.MenuWhatsNew})
         Me.MenuHelp.Text = "&Help"
         Me.MenuWhatsNew.Text = "What's New"
@@ -133,6 +150,14 @@ Partial Class Form1
     Friend WithEvents MenuStrip1 As System.Windows.Forms.MenuStrip
     Friend WithEvents MenuFile As System.Windows.Forms.ToolStripMenuItem
     Friend WithEvents MenuExit As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents MenuTools As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents MenuCovers As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents MenuOverlay As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents MenuGuiMenu As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents MenuLayout As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents MenuProfiles As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents MenuUpdateLoader As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents MenuUpdateConfigurator As System.Windows.Forms.ToolStripMenuItem
     Friend WithEvents MenuHelp As System.Windows.Forms.ToolStripMenuItem
     Friend WithEvents MenuWhatsNew As System.Windows.Forms.ToolStripMenuItem
     Friend WithEvents Tabs As System.Windows.Forms.TabControl
