@@ -14,10 +14,16 @@ Public Class Form1
         "The value is not a number, or out of range.", _
         "", "", _
         "The value has the wrong number of fields.", _
-        "", "", "", _
+        "The text is too long.", "", "", _
         "The value must stand in double quotes."}
 
     Private whatsnew As Form
+
+    ''' <summary>
+    ''' Lines of config.txt and theme.txt whose name no row holds, written back unchanged on save.
+    ''' </summary>
+    Public config_extra As New List(Of String)
+    Public theme_extra As New List(Of String)
 
     Public Sub New()
         InitializeComponent()
@@ -34,13 +40,133 @@ Public Class Form1
         For Each onoff As OptionRadio In New OptionRadio() {GO_vidtv, GO_country_patch, GO_fix_002, GO_ocarina}
             onoff.SetValues(New String() {"0", "1"}, New String() {"off", "on"})
         Next
+        GO_console_transparent.SetValues(New String() {"0", "1"}, New String() {"off", "on"})
+        GO_partition.combo.Items.AddRange(New Object() {New ComboValue("auto", "auto"), New ComboValue("ask", "ask"), New ComboValue("wbfs", "wbfs"), New ComboValue("fat", "fat"), New ComboValue("ntfs", "ntfs"), New ComboValue("ext", "ext")})
+        GO_sort.combo.Items.AddRange(New Object() {New ComboValue("name", "name"), New ComboValue("size*", "size"), New ComboValue("play_count", "play count"), New ComboValue("install", "install date")})
+        Dim rows As List(Of OptionBase) = ConfigRows()
+        For Each row As OptionBase In ThemePanel.Controls
+            rows.Add(row)
+        Next
+        For Each row As OptionBase In rows
+            row.TipCb = "Tick to write " & row.OptionName & " to the file"
+            row.SetTips(ToolTips)
+            row.GoDefault()
+            ' Under Mono a row's font scaling moves its parts after its own resize handler ran; a
+            ' resize lays them out again.
+            row.Width += 1
+        Next
+    End Sub
+
+    ''' <summary>
+    ''' The rows of config.txt, in the order they are written.
+    ''' </summary>
+    Public Function ConfigRows() As List(Of OptionBase)
+        Dim rows As New List(Of OptionBase)
         For Each row As Control In GamePanel.Controls
-            If TypeOf row Is OptionBase Then
-                CType(row, OptionBase).TipCb = "Tick to write " & CType(row, OptionBase).OptionName & " to the file"
-                CType(row, OptionBase).SetTips(ToolTips)
-                CType(row, OptionBase).GoDefault()
+            If TypeOf row Is OptionBase Then rows.Add(row)
+        Next
+        For Each row As Control In DisplayPanel.Controls
+            If TypeOf row Is OptionBase Then rows.Add(row)
+        Next
+        Return rows
+    End Function
+
+    ''' <summary>
+    ''' The rows of theme.txt: this window's theme rows, then the GUI menu wizard's TO_ rows.
+    ''' </summary>
+    Public Function ThemeRows() As List(Of OptionBase)
+        Dim rows As New List(Of OptionBase)
+        For Each row As OptionBase In ThemePanel.Controls
+            rows.Add(row)
+        Next
+        AddThemeRows(Dialog5, rows)
+        Return rows
+    End Function
+
+    Private Sub AddThemeRows(ByVal cont As Control, ByVal rows As List(Of OptionBase))
+        For Each ctrl As Control In cont.Controls
+            If TypeOf ctrl Is OptionBase AndAlso ctrl.Name.StartsWith("TO_") Then
+                rows.Add(ctrl)
+            Else
+                AddThemeRows(ctrl, rows)
             End If
         Next
+    End Sub
+
+    ''' <summary>
+    ''' Resets the rows, then hands each "name = value" line to the row of that name; blank lines
+    ''' and # comments are skipped, and lines no row holds are kept in extra. Returns False when
+    ''' the user stops at an error.
+    ''' </summary>
+    Public Function ReadSettings(ByVal path As String, ByVal rows As List(Of OptionBase), ByVal extra As List(Of String)) As Boolean
+        extra.Clear()
+        For Each row As OptionBase In rows
+            row.cb.Checked = False
+            row.GoDefault()
+        Next
+        Using reader As New StreamReader(path)
+            Dim line As String = reader.ReadLine()
+            While line IsNot Nothing
+                Dim trimmed As String = line.Trim()
+                If trimmed.Length > 0 AndAlso Not trimmed.StartsWith("#") Then
+                    Dim eq As Integer = trimmed.IndexOf("="c)
+                    Dim row As OptionBase = Nothing
+                    If eq > 0 Then row = rows.Find(Function(r) r.OptionName = trimmed.Substring(0, eq).Trim())
+                    If row Is Nothing Then
+                        extra.Add(line)
+                    Else
+                        Try
+                            row.ReadOption(trimmed.Substring(eq + 1).Trim(), False)
+                        Catch ex As OptionException
+                            ' The list rows have asked already before they throw.
+                            If TypeOf row Is OptionCombo OrElse TypeOf row Is OptionRadio Then Return False
+                            If Option_Error(line & vbCrLf & strings(ex.errno)) = MsgBoxResult.No Then Return False
+                        Catch ex As Exception
+                            If Option_Error(line & vbCrLf & ex.Message) = MsgBoxResult.No Then Return False
+                        End Try
+                    End If
+                End If
+                line = reader.ReadLine()
+            End While
+        End Using
+        Return True
+    End Function
+
+    ''' <summary>
+    ''' Writes every ticked row, then the kept lines.
+    ''' </summary>
+    Public Sub WriteSettings(ByVal path As String, ByVal rows As List(Of OptionBase), ByVal extra As List(Of String))
+        Dim writer As TextWriter = New StreamWriter(path)
+        Try
+            For Each row As OptionBase In rows
+                row.WriteOption(writer, False)
+            Next
+            For Each line As String In extra
+                writer.WriteLine(line)
+            Next
+        Finally
+            writer.Close()
+        End Try
+    End Sub
+
+    Private Sub MenuOpen_Click(ByVal sender As Object, ByVal e As EventArgs) Handles MenuOpenConfig.Click, MenuOpenTheme.Click
+        OpenFileDialog1.FileName = If(sender Is MenuOpenConfig, "config.txt", "theme.txt")
+        If OpenFileDialog1.ShowDialog() <> DialogResult.OK Then Return
+        If sender Is MenuOpenConfig Then
+            ReadSettings(OpenFileDialog1.FileName, ConfigRows(), config_extra)
+        Else
+            ReadSettings(OpenFileDialog1.FileName, ThemeRows(), theme_extra)
+        End If
+    End Sub
+
+    Private Sub MenuSave_Click(ByVal sender As Object, ByVal e As EventArgs) Handles MenuSaveConfig.Click, MenuSaveTheme.Click
+        SaveFileDialog1.FileName = If(sender Is MenuSaveConfig, "config.txt", "theme.txt")
+        If SaveFileDialog1.ShowDialog() <> DialogResult.OK Then Return
+        If sender Is MenuSaveConfig Then
+            WriteSettings(SaveFileDialog1.FileName, ConfigRows(), config_extra)
+        Else
+            WriteSettings(SaveFileDialog1.FileName, ThemeRows(), theme_extra)
+        End If
     End Sub
 
     ''' <summary>

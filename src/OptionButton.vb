@@ -195,7 +195,7 @@ Public Class OptionButton
                     ' One or two digits give only the alpha. The colour is black or white,
                     ' whichever contrasts with colour one.
                     Dim exte As Long = Int64.Parse(cset(1), Globalization.NumberStyles.HexNumber)
-                    Dim avg As Integer = colc1.R + colc1.B + colc1.G
+                    Dim avg As Integer = 0 + colc1.R + colc1.B + colc1.G
                     avg = avg \ 3
                     ' The test is the average of colour one's R, G and B. White (255) gives a
                     ' black tint and black (0) a white one.
@@ -228,7 +228,7 @@ Public Class OptionButton
                 ElseIf cset(2).Length <= 2 Then
                     colr3 = OptionColor.radenum.alpha
                     Dim exte As Long = Int64.Parse(cset(2), Globalization.NumberStyles.HexNumber)
-                    Dim avg As Integer = colc1.R + colc1.B + colc1.G
+                    Dim avg As Integer = 0 + colc1.R + colc1.B + colc1.G
                     avg = avg \ 3
                     If avg > 128 Then
                         colc3 = Color.FromArgb(exte, 0, 0, 0)

@@ -34,6 +34,7 @@ Public Class OptionMultiline
         Else
             text_.Text = optvalue
         End If
+        cb.Checked = True
         ClearDependents()
     End Sub
     Public Overrides Sub WriteOption(ByRef writer As TextWriter)

@@ -62,7 +62,7 @@ Public Class OptionPartition
         If cb.Checked Then
             ' auto and ask are written without a number; the other types get the number appended
             ' right after the item's value.
-            If combo.SelectedIndex > 0 Then
+            If combo.SelectedIndex > 1 Then
                 writer.WriteLine("{0} = {1}{2}", opt_name, CType(combo.SelectedItem, ComboValue).value, nud.Value)
             Else
                 writer.WriteLine("{0} = {1}", opt_name, CType(combo.SelectedItem, ComboValue).value)

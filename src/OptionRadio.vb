@@ -30,6 +30,7 @@ Public Class OptionRadio
             arrrad(i).Text = texts(i)
             arrrad(i).Bounds = New Rectangle(x, 0, TextRenderer.MeasureText(texts(i), arrrad(i).Font).Width + 24, 24)
             Controls.Add(arrrad(i))
+            arrrad(i).BringToFront()
             x = arrrad(i).Right + 4
             AddHandler arrrad(i).Click, AddressOf rad_Click
         Next
