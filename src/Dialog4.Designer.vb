@@ -32,6 +32,7 @@ Partial Class Dialog4
         Me.Label1 = New System.Windows.Forms.Label()
         Me.Label2 = New System.Windows.Forms.Label()
         Me.ToolTips = New System.Windows.Forms.ToolTip(Me.components)
+        Me.FolderBrowserDialog = New System.Windows.Forms.FolderBrowserDialog()
         Me.TableLayoutPanel1.SuspendLayout()
         Me.SuspendLayout()
         '
@@ -125,6 +126,10 @@ Partial Class Dialog4
         '
         Me.ToolTips.AutomaticDelay = 1000
         '
+        'FolderBrowserDialog
+        '
+        Me.FolderBrowserDialog.ShowNewFolderButton = True
+        '
         'Dialog4
         '
         Me.AcceptButton = Me.OK_Button
@@ -161,4 +166,5 @@ End Sub
     Friend WithEvents Label1 As System.Windows.Forms.Label
     Friend WithEvents Label2 As System.Windows.Forms.Label
     Friend WithEvents ToolTips As System.Windows.Forms.ToolTip
+    Friend WithEvents FolderBrowserDialog As System.Windows.Forms.FolderBrowserDialog
 End Class

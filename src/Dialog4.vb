@@ -1,11 +1,14 @@
 Imports System.IO
+Imports Ionic.Zip
 
 Public Class Dialog4
     ''' <summary>
-    ''' Entry 0 prefixes the release date, 1 and 2 are window titles; "stringsN" lines overwrite
+    ''' Entry 0 prefixes the release date, 1 and 2 are window titles, 3 is the folder prompt, 4 the
+    ''' error prefix and 5 the done message ({0} release, {1} folder); "stringsN" lines overwrite
     ''' them by index.
     ''' </summary>
-    Public strings() As String = {"Released: ", "Update Configurable USB Loader", "Update Configurator"}
+    Public strings() As String = {"Released: ", "Update Configurable USB Loader", "Update Configurator", _
+        "Choose the folder to unpack the release into", "The update failed: ", "{0} is unpacked into {1}"}
     Private loaded As Boolean = False
 
     Private Sub F3KeyDown(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles Me.KeyDown
@@ -16,6 +19,18 @@ Public Class Dialog4
     End Sub
 
     Private Sub OK_Button_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles OK_Button.Click
+        Dim rel As Release = CType(versions.SelectedItem, Release)
+        If rel Is Nothing Then Return
+        FolderBrowserDialog.Description = strings(3)
+        If Not metacb.Visible Then FolderBrowserDialog.SelectedPath = Application.StartupPath
+        If FolderBrowserDialog.ShowDialog() <> Windows.Forms.DialogResult.OK Then Return
+        Try
+            Download(rel, FolderBrowserDialog.SelectedPath, metacb.Visible AndAlso Not metacb.Checked)
+        Catch ex As Exception
+            MsgBox(strings(4) & ex.Message)
+            Return
+        End Try
+        MsgBox(String.Format(strings(5), rel.name, FolderBrowserDialog.SelectedPath))
         Me.DialogResult = System.Windows.Forms.DialogResult.OK
         Me.Close()
     End Sub
@@ -124,6 +139,19 @@ Public Class Dialog4
         notes.Width = Me.Width - 410 + 264
         notes.Height = Me.Height - 260 + 172
         versions.Height = Me.Height - 260 + 173
+    End Sub
+
+    ''' <summary>
+    ''' Fetches the release's zip and unpacks it into folder, overwriting what is there except an
+    ''' existing meta.xml when keepMeta is set. A fetch that fails or data that is no zip throws
+    ''' before anything is written.
+    ''' </summary>
+    Friend Sub Download(ByVal rel As Release, ByVal folder As String, ByVal keepMeta As Boolean)
+        Using zip As ZipFile = ZipFile.Read(New MemoryStream(New Net.WebClient().DownloadData(rel.url)))
+            For Each entry As ZipEntry In zip
+                entry.Extract(folder, If(keepMeta AndAlso Path.GetFileName(entry.FileName).ToLower() = "meta.xml", ExtractExistingFileAction.DoNotOverwrite, ExtractExistingFileAction.OverwriteSilently))
+            Next
+        End Using
     End Sub
 
     Public Sub ModeChange(ByVal mode As Boolean)

@@ -91,4 +91,25 @@ Public Class Form1
     Private Sub MenuExit_Click(ByVal sender As Object, ByVal e As EventArgs) Handles MenuExit.Click
         Me.Close()
     End Sub
+
+    ''' <summary>
+    ''' Tools > Update loader / Update configurator: lists the releases of loader.txt or
+    ''' configurator.txt at the update address in Dialog4.
+    ''' </summary>
+    Private Sub MenuUpdate_Click(ByVal sender As Object, ByVal e As EventArgs) Handles MenuUpdateLoader.Click, MenuUpdateConfigurator.Click
+        Dim mode As Boolean = sender Is MenuUpdateConfigurator
+        Dialog4.Initialise()
+        Dialog4.ModeChange(mode)
+        Try
+            Dim address As New Uri(New Uri(My.Settings.UpdateAddress), If(mode, "configurator.txt", "loader.txt"))
+            Dim releases As List(Of Release) = Release.ReadList(New Net.WebClient().DownloadString(address), address)
+            Dialog4.versions.Items.Clear()
+            Dialog4.versions.Items.AddRange(releases.ToArray())
+        Catch ex As Exception
+            MsgBox(Dialog4.strings(4) & ex.Message)
+            Return
+        End Try
+        If Dialog4.versions.Items.Count > 0 Then Dialog4.versions.SelectedIndex = 0
+        Dialog4.ShowDialog(Me)
+    End Sub
 End Class

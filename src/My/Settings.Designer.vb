@@ -38,6 +38,15 @@ Namespace My
                 Return defaultInstance
             End Get
         End Property
+
+        <Global.System.Configuration.ApplicationScopedSettingAttribute(), _
+         Global.System.Diagnostics.DebuggerNonUserCodeAttribute(), _
+         Global.System.Configuration.DefaultSettingValueAttribute("http://127.0.0.1:8080/")> _
+        Public ReadOnly Property UpdateAddress() As String
+            Get
+                Return CType(Me("UpdateAddress"), String)
+            End Get
+        End Property
     End Class
 End Namespace
 
