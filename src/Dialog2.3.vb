@@ -292,7 +292,7 @@ Partial Public Class Dialog2
         End If
     End Sub
 
-    Private Sub ButtonRemove_Click(sender As Object, e As EventArgs)
+    Private Sub ButtonRemove_Click(sender As Object, e As EventArgs) Handles ButtonRemove.Click
         If games.SelectedRows IsNot Nothing AndAlso games.SelectedRows.Count > 0 AndAlso games.SelectedRows(0).Index >= 0 Then
             ' Counts are lowered from the row's check cells before the row is removed, because
             ' those values are gone afterwards.
@@ -320,9 +320,294 @@ Partial Public Class Dialog2
         End If
     End Sub
 
-    Private Sub Image_disc_Click(sender As Object, e As EventArgs) Handles Image_disc.Click
-        Image_disc.Image.Save("C:\scratch\usb-loader\covers\disc\AA-im.png")
-        Image_disc.Image.Save("C:\scratch\usb-loader\covers\disc\AA-im2.png")
+    Private Sub Dialog2_Load(sender As Object, e As EventArgs) Handles Me.Load
+        ' The language file is read once; a second Load of the same window keeps what it set.
+        If Not loaded Then
+            Dim loc As String = Path.Combine(Application.StartupPath, "coverswiz.cdb")
+            If Not File.Exists(loc) Then loc = Path.Combine(Application.StartupPath, "languages\coverswiz.cdb")
+            If Not File.Exists(loc) Then loc = Path.Combine(Application.StartupPath, "cdbs\coverswiz.cdb")
+            If File.Exists(loc) Then
+                Dim reader As New StreamReader(loc)
+                Dim line As String = reader.ReadLine
+                While line IsNot Nothing
+                    ' Escaped pairs become placeholders before the '#' comment strip and the '|'
+                    ' split, so %# and %| survive as literal characters.
+                    line = line.Replace("%%", "{p}").Replace("%\", "{b}").Replace("%|", "{v}").Replace("%#", "{h}")
+                    Dim com As Integer = line.IndexOf("#"c)
+                    If com >= 0 Then
+                        line = line.Substring(0, com).Trim
+                    Else
+                        line = line.Trim
+                    End If
+                    Dim pipe As Integer = line.IndexOf("|"c)
+                    If pipe > 0 Then
+                        Dim pipe2 As Integer = line.IndexOf("|"c, pipe + 1)
+                        Dim id As String = line.Substring(0, pipe).Trim
+                        Dim value As String
+                        Dim text As String
+                        If pipe2 > 0 Then
+                            value = line.Substring(pipe + 1, pipe2 - pipe - 1).Trim.Replace("\", vbCrLf).Replace("{p}", "%").Replace("{b}", "\").Replace("{v}", "|").Replace("{h}", "#")
+                            text = line.Substring(pipe2 + 1).Trim.Replace("\", vbCrLf).Replace("{p}", "%").Replace("{b}", "\").Replace("{v}", "|").Replace("{h}", "#")
+                        Else
+                            value = line.Substring(pipe + 1).Trim.Replace("\", vbCrLf).Replace("{p}", "%").Replace("{b}", "\").Replace("{v}", "|").Replace("{h}", "#")
+                            text = ""
+                        End If
+                        If id.StartsWith("strings") Then
+                            Dim index As Integer = Integer.Parse(id.Substring(7))
+                            If index >= 0 AndAlso index < strings.Length Then strings(index) = value.Trim(""""c)
+                        ElseIf Not id.StartsWith("F") Then
+                            Dim con As Control = findControl(id, Me)
+                            If con IsNot Nothing Then
+                                ' The control text changes only when a second '|' exists.
+                                ToolTips.SetToolTip(con, value)
+                                If pipe2 > 0 Then con.Text = text
+                            End If
+                        End If
+                    End If
+                    line = reader.ReadLine
+                End While
+                reader.Close()
+            End If
+            fallback_2d = True
+        End If
+        loaded = True
+        ' Set after loading so a translated title and headers are used.
+        Me.Text = strings(10)
+        UpdateCounts(False)
+    End Sub
+
+    ''' <summary>
+    ''' Depth-first, case-sensitive name match; the first control found wins.
+    ''' </summary>
+    Private Function findControl(str As String, cont As Control) As Control
+        If cont.Name.Equals(str) Then Return cont
+        For Each c As Control In cont.Controls
+            Dim result As Control = findControl(str, c)
+            If result IsNot Nothing Then Return result
+        Next
+        Return Nothing
+    End Function
+
+    Private Sub F3KeyDown(sender As Object, e As KeyEventArgs) Handles Me.KeyDown
+        ' KeyPreview is on, so F3 works while any control has focus.
+        If e.KeyCode = Keys.F3 Then Form1.WhatsNewToggle(Me, Nothing)
+    End Sub
+
+    Private Sub Dialog2_Resize(sender As Object, e As EventArgs) Handles Me.Resize
+        ' Grows the grid and the previews by how far the client area exceeds its 900x580 design
+        ' size: the grid takes the extra width and half the extra height, the previews the rest.
+        Dim w As Integer = Me.ClientSize.Width - 900
+        Dim h As Integer = Me.ClientSize.Height - 580
+        games.Size = New Size(536 + w, 330 + h \ 2)
+        Dim pictures() As PictureBox = {Image_2D, Image_3D, Image_disc, Image_full}
+        Dim labels() As Label = {Label_2D, Label_3D, Label_Disc, Label_full}
+        Dim misses() As Label = {Label_Miss2D, Label_Miss3D, Label_MissDisc, Label_MissFull}
+        For i As Integer = 0 To 3
+            pictures(i).SetBounds(4 + i * (134 + w \ 4), 356 + h \ 2, 130 + w \ 4, 180 + h - h \ 2)
+            labels(i).Location = New Point(pictures(i).Left, pictures(i).Top - 16)
+            misses(i).Location = New Point(pictures(i).Left, pictures(i).Bottom + 4)
+        Next
+        FixFullRes.Location = New Point(Image_full.Left + 40, Label_full.Top)
+    End Sub
+
+    Private Sub ButtonExit_Click(sender As Object, e As EventArgs) Handles ButtonExit.Click
+        Me.Close()
+    End Sub
+
+    ''' <summary>
+    ''' Lists one game: a Game, a grid row and two game_list keys, the ID and its first four
+    ''' characters (ButtonRemove_Click removes both). An ID whose first four characters are
+    ''' already listed is skipped, and so is an ID of four characters or fewer, whose two keys
+    ''' would be the same.
+    ''' </summary>
+    Private Sub AddGame(ByVal title As String, ByVal ID As String)
+        If ID.Length <= 4 OrElse game_list.Contains(ID.Substring(0, 4)) Then Return
+        Dim game As New Game(title, ID)
+        game.row = games.Rows(games.Rows.Add(title, ID, False, False, False, False))
+        game_list.Add(game, ID)
+        game_list.Add(game, ID.Substring(0, 4))
+        count_total += 1
+    End Sub
+
+    ''' <summary>
+    ''' Rescans the four cover folders: ticks the covers on disk and sets the counts.
+    ''' </summary>
+    Private Sub UpdateDirs()
+        If fallback_2d AndAlso Not fallingback_2d Then
+            UpdateDirFallback(Path_2D, Image_2D, count_2D, "column_2d", My.Resources.noimage2D, Type_2D)
+        Else
+            UpdateDir(Path_2D, Image_2D, count_2D, "column_2d", My.Resources.noimage2D, Type_2D)
+        End If
+        UpdateDir(Path_3D, Image_3D, count_3D, "column_3d", My.Resources.noimage3D, Type_3D)
+        UpdateDir(Path_Disc, Image_disc, count_Disc, "column_disc", My.Resources.noimageDisc, Type_Disc)
+        UpdateDir(Path_Full, Image_full, count_Full, "column_full", My.Resources.noimage2D, Type_Full)
+    End Sub
+
+    ''' <summary>
+    ''' Adds the games of a titles file, one a line as "ID = Title", then rescans the folders.
+    ''' </summary>
+    Friend Sub AddTitles(ByVal fileName As String)
+        For Each line As String In File.ReadAllLines(fileName)
+            Dim i As Integer = line.IndexOf("="c)
+            If i > 0 Then AddGame(line.Substring(i + 1).Trim(), line.Substring(0, i).Trim())
+        Next
+        UpdateDirs()
+    End Sub
+
+    Private Sub ButtonAddTxt_Click(sender As Object, e As EventArgs) Handles ButtonAddTxt.Click
+        OpenFileDialogTitles.Title = strings(9)
+        If OpenFileDialogTitles.ShowDialog() = Windows.Forms.DialogResult.OK Then AddTitles(OpenFileDialogTitles.FileName)
+    End Sub
+
+    Private Sub ButtonAddFolder_Click(sender As Object, e As EventArgs) Handles ButtonAddFolder.Click
+        FolderBrowserDialog.Description = strings(3)
+        FolderBrowserDialog.ShowNewFolderButton = False
+        If FolderBrowserDialog.ShowDialog() = Windows.Forms.DialogResult.OK Then
+            ' Each game is a sub-folder or file whose name holds the ID in brackets, e.g.
+            ' "Title [ABCD01]".
+            For Each entry As String In Directory.GetFileSystemEntries(FolderBrowserDialog.SelectedPath)
+                Dim name As String = Path.GetFileName(entry)
+                Dim i As Integer = name.IndexOf("["c)
+                Dim j As Integer = name.IndexOf("]"c, i + 1)
+                If i >= 0 AndAlso j > i Then AddGame(name.Substring(0, i).Trim(), name.Substring(i + 1, j - i - 1))
+            Next
+            UpdateDirs()
+        End If
+    End Sub
+
+    Private Sub ButtonSelected_Click(sender As Object, e As EventArgs) Handles ButtonSelected.Click
+        ' As ButtonAll_Click, over the selected rows only.
+        Dim stw As New StringWriter
+        Prog.Visible = True
+        Prog.Value = 0
+        Prog.Maximum = games.SelectedRows.Count
+        For Each row As DataGridViewRow In games.SelectedRows
+            Dim _types(3) As Boolean
+            _types(0) = Type_2D.Checked AndAlso (Mode_All.Checked OrElse Not CBool(row.Cells("column_2d").Value))
+            _types(1) = Type_3D.Checked AndAlso (Mode_All.Checked OrElse Not CBool(row.Cells("column_3d").Value))
+            _types(2) = Type_Disc.Checked AndAlso (Mode_All.Checked OrElse Not CBool(row.Cells("column_disc").Value))
+            _types(3) = Type_Full.Checked AndAlso (Mode_All.Checked OrElse Not CBool(row.Cells("column_full").Value))
+            DownloadCovers(row, _types, stw)
+            Prog.Increment(1)
+        Next
+        Dim _result As String = stw.ToString()
+        If _result.Length = 0 Then _result = strings(4)
+        MsgBox(strings(5) & vbNewLine & _result)
+    End Sub
+
+    Private Sub ButtonReset_Click(sender As Object, e As EventArgs) Handles ButtonReset.Click
+        games.Rows.Clear()
+        game_list.Clear()
+        count_total = 0
+        count_2D = 0
+        count_3D = 0
+        count_Disc = 0
+        count_Full = 0
+        UpdateSelected()
+        UpdateCounts(False)
+    End Sub
+
+    ''' <summary>
+    ''' Deletes the covers of the kinds ticked under the types for the selected rows, after one
+    ''' confirmation.
+    ''' </summary>
+    Private Sub ButtonDeleteSelected_Click(sender As Object, e As EventArgs) Handles ButtonDeleteSelected.Click
+        Dim checks() As CheckBox = {Type_2D, Type_3D, Type_Disc, Type_Full}
+        Dim paths() As TextBox = {Path_2D, Path_3D, Path_Disc, Path_Full}
+        Dim files As New List(Of String), kinds As New List(Of String), titles As New List(Of String), IDs As New List(Of String)
+        For Each row As DataGridViewRow In games.SelectedRows
+            titles.Add(row.Cells("column_titles").Value.ToString())
+            IDs.Add(row.Cells("column_ID").Value.ToString())
+        Next
+        For i As Integer = 0 To 3
+            If checks(i).Checked Then
+                kinds.Add(checks(i).Text)
+                For Each ID As String In IDs
+                    For Each name As String In {ID, ID.Substring(0, 4)}
+                        Dim coverPath As String = Path.Combine(paths(i).Text.Replace("*base*", Path_Base.Text), name & ".png")
+                        If File.Exists(coverPath) Then files.Add(coverPath)
+                    Next
+                Next
+            End If
+        Next
+        If files.Count = 0 Then
+            MsgBox(strings(15))
+        ElseIf MsgBox(String.Format(strings(14), String.Join(", ", kinds), String.Join(", ", titles), String.Join(", ", IDs)), MsgBoxStyle.YesNo) = MsgBoxResult.Yes Then
+            For Each coverPath As String In files
+                File.Delete(coverPath)
+            Next
+            MsgBox(String.Format(strings(16), String.Join(vbNewLine, files)))
+            UpdateDirs()
+        End If
+    End Sub
+
+    ''' <summary>
+    ''' Fetches the kinds flagged in types (0 = 2D, 1 = 3D, 2 = disc, 3 = full) for one row. In a
+    ''' URL box {ID} stands for the game ID and {CC} for the CC box; each cover is saved as ID.png
+    ''' in its kind's folder. A cover the server does not have (404) writes nothing to stw.
+    ''' </summary>
+    Friend Sub DownloadCovers(ByVal row As DataGridViewRow, ByVal types() As Boolean, ByVal stw As StringWriter)
+        Dim urls() As TextBox = {URL_2D, URL_3D, URL_Disc, URL_Full}
+        Dim paths() As TextBox = {Path_2D, Path_3D, Path_Disc, Path_Full}
+        Dim kinds() As CheckBox = {Type_2D, Type_3D, Type_Disc, Type_Full}
+        Dim cols() As String = {"column_2d", "column_3d", "column_disc", "column_full"}
+        Dim ID As String = row.Cells("column_ID").Value.ToString()
+        Using client As New Net.WebClient
+            For i As Integer = 0 To 3
+                If types(i) Then
+                    Dim url As String = urls(i).Text.Replace("{ID}", ID).Replace("{CC}", CC.Text)
+                    Try
+                        Dim data() As Byte = client.DownloadData(url)
+                        File.WriteAllBytes(Path.Combine(paths(i).Text.Replace("*base*", Path_Base.Text), ID & ".png"), data)
+                        stw.WriteLine(String.Format(strings(7), row.Cells("column_titles").Value, ID, url, kinds(i).Text))
+                        ' A cover fetched again in Mode_All is already counted.
+                        If Not CBool(row.Cells(cols(i)).Value) Then
+                            Select Case i
+                                Case 0
+                                    count_2D += 1
+                                Case 1
+                                    count_3D += 1
+                                Case 2
+                                    count_Disc += 1
+                                Case 3
+                                    count_Full += 1
+                            End Select
+                        End If
+                        row.Cells(cols(i)).Value = True
+                    Catch ex As Net.WebException When TypeOf ex.Response Is Net.HttpWebResponse AndAlso CType(ex.Response, Net.HttpWebResponse).StatusCode = Net.HttpStatusCode.NotFound
+                        ' The server has no such cover: nothing is reported.
+                    Catch ex As Exception
+                        stw.WriteLine(strings(2) & ex.Message)
+                    End Try
+                End If
+            Next
+        End Using
+        UpdateSelected()
+    End Sub
+
+    ''' <summary>
+    ''' Shows the counts in the column headers and the Label_Miss* labels. With refresh, the four
+    ''' cover counts are first recounted from the ticks in the grid.
+    ''' </summary>
+    Friend Sub UpdateCounts(ByVal refresh As Boolean)
+        If refresh Then
+            count_2D = 0
+            count_3D = 0
+            count_Disc = 0
+            count_Full = 0
+            For Each row As DataGridViewRow In games.Rows
+                If CBool(row.Cells("column_2d").Value) Then count_2D += 1
+                If CBool(row.Cells("column_3d").Value) Then count_3D += 1
+                If CBool(row.Cells("column_disc").Value) Then count_Disc += 1
+                If CBool(row.Cells("column_full").Value) Then count_Full += 1
+            Next
+        End If
+        column_titles.HeaderText = String.Format(strings(0), count_total)
+        column_ID.HeaderText = strings(1)
+        Label_Miss2D.Text = String.Format(strings(8), count_total - count_2D)
+        Label_Miss3D.Text = String.Format(strings(8), count_total - count_3D)
+        Label_MissDisc.Text = String.Format(strings(8), count_total - count_Disc)
+        Label_MissFull.Text = String.Format(strings(8), count_total - count_Full)
     End Sub
 End Class
 

@@ -91,4 +91,8 @@ Public Class Form1
     Private Sub MenuExit_Click(ByVal sender As Object, ByVal e As EventArgs) Handles MenuExit.Click
         Me.Close()
     End Sub
+
+    Private Sub MenuCovers_Click(ByVal sender As Object, ByVal e As EventArgs) Handles MenuCovers.Click
+        Dialog2.ShowDialog(Me)
+    End Sub
 End Class
