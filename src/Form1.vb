@@ -238,4 +238,8 @@ Public Class Form1
         If Dialog4.versions.Items.Count > 0 Then Dialog4.versions.SelectedIndex = 0
         Dialog4.ShowDialog(Me)
     End Sub
+
+    Private Sub MenuCovers_Click(ByVal sender As Object, ByVal e As EventArgs) Handles MenuCovers.Click
+        Dialog2.ShowDialog(Me)
+    End Sub
 End Class
