@@ -91,4 +91,13 @@ Public Class Form1
     Private Sub MenuExit_Click(ByVal sender As Object, ByVal e As EventArgs) Handles MenuExit.Click
         Me.Close()
     End Sub
+
+    ''' <summary>
+    ''' The overlay wizard is modeless and its Close only hides it, so the one instance keeps its
+    ''' boxes between openings.
+    ''' </summary>
+    Private Sub MenuOverlay_Click(ByVal sender As Object, ByVal e As EventArgs) Handles MenuOverlay.Click
+        Form4.Show()
+        Form4.Activate()
+    End Sub
 End Class

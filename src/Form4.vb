@@ -12,16 +12,31 @@ Public Class Form4
     ''' are appended to it. strings holds the message texts by index, and the language file can
     ''' overwrite them one entry at a time.
     ''' </summary>
-    Dim native_name As String, strings() As String
+    Dim native_name As String = "Native(", strings() As String = {
+        "The background must be a 32-bit PNG. It will be converted to 480 pixels high; choose where to save the PNG.",
+        "The background must be 480 pixels high. It will be resized; choose where to save it.",
+        "The background must be at least 640 pixels wide. It will be stretched to 640; choose where to save it.",
+        "There was an error: ",
+        "{0},{1}",
+        "Configurable USB Loader Overlay Wizard",
+        "Instructions for Overlay Wizard"}
+    ''' <summary>
+    ''' The buttons image from But_Load_but_Click; Nothing until one is loaded.
+    ''' </summary>
     Dim but_image As Image
-    Dim F5 As Form5
+    Dim F5 As New Form5
     ''' <summary>
     ''' True while the preview is in 640 mode, so leaving that mode undoes the centre-crop shift
     ''' instead of scaling.
     ''' </summary>
     Dim prev_640 As Boolean
 
-    Private Sub F3KeyDown(ByVal sender As Object, ByVal e As KeyEventArgs)
+    Public Sub New()
+        InitializeComponent()
+        But_default_Click(Nothing, Nothing)
+    End Sub
+
+    Private Sub F3KeyDown(ByVal sender As Object, ByVal e As KeyEventArgs) Handles Me.KeyDown
         If e.KeyCode = Keys.F3 Then
             Form1.WhatsNewToggle(Me, Nothing)
         End If
@@ -80,7 +95,7 @@ Public Class Form4
     ''' <summary>
     ''' Half-width, in pixels, of the band around each edge that counts as grabbing that edge.
     ''' </summary>
-    Dim REG As Integer
+    Dim REG As Integer = 4
     ''' <summary>
     ''' For resize grabs these hold the box width and height at grab time. For move grabs they hold
     ''' the pointer position inside the box.
@@ -107,7 +122,7 @@ Public Class Form4
             ' the old width so the boxes can be rescaled to the new one.
             Dim bg_w As Integer
             bg_w = 0
-            If Not (Img.RawFormat.Equals(ImageFormat.Png) OrElse Not Img.PixelFormat = PixelFormat.Format32bppArgb) Then
+            If Not Img.RawFormat.Equals(ImageFormat.Png) OrElse Not Img.PixelFormat = PixelFormat.Format32bppArgb Then
                 MsgBox(strings(0))
                 SaveFileDialog1.FileName = IO.Path.ChangeExtension(Txt_bg.Text, ".png")
                 If SaveFileDialog1.ShowDialog() = DialogResult.OK Then
@@ -238,6 +253,38 @@ Public Class Form4
             Txt_bg.Text = OpenFileDialog1.FileName
             OpenBackground()
         End If
+    End Sub
+
+    ''' <summary>
+    ''' Loads the picked buttons image at its own size where the image box stands, and makes
+    ''' But_draw_but usable. Errors show strings(3) followed by the exception text.
+    ''' </summary>
+    Private Sub But_Load_but_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles But_Load_but.Click
+        OpenFileDialog1.FileName = Txt_but.Text
+        If OpenFileDialog1.ShowDialog() = DialogResult.OK Then
+            Try
+                ' Read through a MemoryStream, as in OpenBackground, so the file is not held open.
+                but_image = Image.FromStream(New IO.MemoryStream(IO.File.ReadAllBytes(OpenFileDialog1.FileName)))
+                Txt_but.Text = OpenFileDialog1.FileName
+                rect_butim.Size = but_image.Size
+                But_draw_but.Enabled = True
+            Catch ex As Exception
+                MsgBox(strings(3) & ex.Message)
+            End Try
+        End If
+    End Sub
+
+    ''' <summary>
+    ''' Starting boxes, laid out for a 640-wide screen; X and Width scale to the current preview
+    ''' width, as a stretched width change does. The buttons image keeps its size.
+    ''' </summary>
+    Private Sub But_default_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles But_default.Click
+        Dim w As Double = PictureBox1.Width / 640
+        rect_con = New Rectangle(CInt(16 * w), 32, CInt(400 * w), 352)
+        rect_cov = New Rectangle(CInt(440 * w), 48, CInt(176 * w), 248)
+        rect_but = New Rectangle(CInt(16 * w), 400, CInt(608 * w), 64)
+        rect_butim.Location = New Point(CInt(24 * w), 408)
+        PictureBox1.Invalidate()
     End Sub
 
     ''' <summary>
@@ -1514,7 +1561,7 @@ Public Class Form4
     ''' from strings(5) on every call.
     ''' </summary>
     Private loaded As Boolean
-    Private Sub Form4_Load(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub Form4_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Me.Load
         If Not loaded Then
             'compress if too tall
             Dim scrh As Integer
