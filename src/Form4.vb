@@ -275,15 +275,15 @@ Public Class Form4
     End Sub
 
     ''' <summary>
-    ''' Starting boxes, laid out for a 640-wide screen; X and Width scale to the current preview
-    ''' width, as a stretched width change does. The buttons image keeps its size.
+    ''' Starting boxes, laid out for a 640-wide screen and centred in a wider preview, the way
+    ''' leaving 640 mode shifts them. The buttons image keeps its size.
     ''' </summary>
     Private Sub But_default_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles But_default.Click
-        Dim w As Double = PictureBox1.Width / 640
-        rect_con = New Rectangle(CInt(16 * w), 32, CInt(400 * w), 352)
-        rect_cov = New Rectangle(CInt(440 * w), 48, CInt(176 * w), 248)
-        rect_but = New Rectangle(CInt(16 * w), 400, CInt(608 * w), 64)
-        rect_butim.Location = New Point(CInt(24 * w), 408)
+        Dim x As Integer = (PictureBox1.Width - 640) \ 2
+        rect_con = New Rectangle(x + 16, 32, 400, 352)
+        rect_cov = New Rectangle(x + 440, 48, 176, 248)
+        rect_but = New Rectangle(x + 16, 400, 608, 64)
+        rect_butim.Location = New Point(x + 24, 408)
         PictureBox1.Invalidate()
     End Sub
 
