@@ -251,4 +251,12 @@ Public Class Form1
         Form4.Show()
         Form4.Activate()
     End Sub
+
+    ''' <summary>
+    ''' The layout wizard starts from the rows' values each time; OK writes them back.
+    ''' </summary>
+    Private Sub MenuLayout_Click(ByVal sender As Object, ByVal e As EventArgs) Handles MenuLayout.Click
+        Form2.Initialise()
+        Form2.ShowDialog(Me)
+    End Sub
 End Class
