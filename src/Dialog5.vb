@@ -120,6 +120,10 @@ Public Class Dialog5
 
             fonty = New System.Drawing.Font("Lucida Console", 16, FontStyle.Regular, GraphicsUnit.Pixel)
 
+            ' The window colours start at their unticked defaults, unless a theme file ticked them.
+            cbb_CheckedChanged(cbb, EventArgs.Empty)
+            cbp_CheckedChanged(cbp, EventArgs.Empty)
+
             ' Removes preview items from a previous build so Paint does not draw them twice.
             PictureBox1.Controls.Clear()
 
@@ -783,6 +787,7 @@ Public Class Dialog5
                 Else
                     if_window.tb_loc.Text = strings(6)
                 End If
+                if_window.fallback = Not thwin
 
                 if_window.tb_file.Text = default_window
 
@@ -800,6 +805,7 @@ Public Class Dialog5
                 if_window.tb_file.Text = ""
                 if_window.tb_states.Text = "1"
                 if_window.image = My.Resources.window
+                if_window.fallback = True
             End If
 
             If foundp Then
@@ -809,6 +815,7 @@ Public Class Dialog5
                 Else
                     if_page.tb_loc.Text = strings(6)
                 End If
+                if_page.fallback = Not thpag
 
                 if_page.tb_file.Text = default_page
 
@@ -836,7 +843,7 @@ Public Class Dialog5
             if_page.tb_loc.Text = strings(7)
             if_page.tb_file.Text = ""
             if_page.tb_states.Text = "1"
-            if_window.image = My.Resources.window
+            if_page.image = My.Resources.window
             if_page.fallback = True
         End Try
 
@@ -853,6 +860,7 @@ Public Class Dialog5
         FileChanged(TO_gui_button_view, if_view)
         FileChanged(TO_gui_button_filter, if_filter)
         FileChanged(TO_gui_button_sort, if_sort)
+        PictureBox1.Invalidate()
     End Sub
 
     ''' <summary>
@@ -861,4 +869,77 @@ Public Class Dialog5
     Private Sub PathChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles tb_base.Validated, tb_theme.Validated
         PathChanged()
     End Sub
+
+    ''' <summary>
+    ''' Copies of the TO_ rows, each with its row as Over, and the window colour lines. KeepValues
+    ''' fills them before the wizard shows; PutBack hands them back to the rows on Cancel.
+    ''' </summary>
+    Private kept As New List(Of Object)
+    Private kept_colors As List(Of String)
+
+    Public Sub KeepValues()
+        If kept.Count = 0 Then
+            Dim rows As New List(Of OptionBase)(Buttonoptions1.buttons)
+            rows.AddRange(Buttonoptions21.buttons)
+            For Each row As Object In rows
+                Dim copy As Object = Activator.CreateInstance(row.GetType())
+                copy.bo = row.bo
+                copy.Over = row
+                kept.Add(copy)
+            Next
+        End If
+        For Each copy As Object In kept
+            copy.TransferOver()
+        Next
+        kept_colors = WindowColorLines(New List(Of String))
+    End Sub
+
+    Public Sub PutBack()
+        For Each copy As Object In kept
+            copy.Over.Over = copy
+            copy.Over.TransferOver()
+            copy.Over.Over = Nothing
+        Next
+        ReadWindowColors(kept_colors)
+    End Sub
+
+    ''' <summary>
+    ''' Takes the gui_window_color_base and gui_window_color_popup lines (RRGGBBAA) out of the
+    ''' theme file's kept lines and ticks their colours; a colour with no line goes back to its
+    ''' default. A value that is not hex stays among the kept lines.
+    ''' </summary>
+    Public Sub ReadWindowColors(ByVal extra As List(Of String))
+        cbb.Checked = False
+        cbp.Checked = False
+        For Each line As String In extra.ToArray()
+            Dim eq As Integer = line.IndexOf("="c)
+            Dim n As Long
+            If eq > 0 AndAlso Long.TryParse(line.Substring(eq + 1).Trim, Globalization.NumberStyles.HexNumber, Nothing, n) Then
+                Dim col As Color = Color.FromArgb(n And 255, n >> 24 And 255, n >> 16 And 255, n >> 8 And 255)
+                Select Case line.Substring(0, eq).Trim
+                    Case "gui_window_color_base"
+                        nudb.Value = col.A
+                        cbb.Checked = True
+                        colb.BackColor = col
+                        extra.Remove(line)
+                    Case "gui_window_color_popup"
+                        nudp.Value = col.A
+                        cbp.Checked = True
+                        colp.BackColor = col
+                        extra.Remove(line)
+                End Select
+            End If
+        Next
+    End Sub
+
+    ''' <summary>
+    ''' The theme file's kept lines, after a line for each ticked window colour.
+    ''' </summary>
+    Public Function WindowColorLines(ByVal extra As List(Of String)) As List(Of String)
+        Dim lines As New List(Of String)
+        If cbb.Checked Then lines.Add("gui_window_color_base = " & colb.Text)
+        If cbp.Checked Then lines.Add("gui_window_color_popup = " & colp.Text)
+        lines.AddRange(extra)
+        Return lines
+    End Function
 End Class

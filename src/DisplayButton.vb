@@ -36,8 +36,8 @@ Class DisplayButton
         If Not (optbut Is Nothing) Then
             Me.Left = optbut.x
             Me.Top = optbut.y
-            Me.Width = optbut.Width
-            Me.Height = optbut.Height
+            Me.Width = optbut.w
+            Me.Height = optbut.h
         End If
         Me.type = type
         Me.Text = text
@@ -46,8 +46,8 @@ Class DisplayButton
 
     Public Overrides Sub Display(ByRef e As Windows.Forms.PaintEventArgs, ByVal xoff As Integer, ByVal yoff As Integer)
         ' Returning on zero width also keeps the divisions by Me.Width below from ever dividing by
-        ' zero.
-        If Not Me.Visible OrElse Me.Width <= 0 OrElse Me.Height <= 0 Then
+        ' zero. The row's size decides, since Mono keeps a control at least 1x1.
+        If Not Me.Visible OrElse optbut.w <= 0 OrElse optbut.h <= 0 Then
             Return
         End If
         Dim sf As New Drawing.StringFormat(StringFormatFlags.NoWrap Or StringFormatFlags.NoClip)
@@ -59,8 +59,11 @@ Class DisplayButton
 
             Dim imgatt As New Imaging.ImageAttributes
             Dim colmat As New Imaging.ColorMatrix
-            Dim matrix As New Drawing2D.Matrix
-            Dim midamatrix As New Drawing2D.Matrix
+            ' The transforms start from the one the item is drawn with, which under Mono moves a
+            ' transparent child's background painting to the parent's origin.
+            Dim shift As Drawing2D.Matrix = e.Graphics.Transform
+            Dim matrix As Drawing2D.Matrix = e.Graphics.Transform
+            Dim midamatrix As Drawing2D.Matrix = e.Graphics.Transform
             Dim offset As Integer = 0
             ' onstate is the height of one state section in the source image. By default it is
             ' half the image width, which suits the three-slice layout.
@@ -215,8 +218,8 @@ Class DisplayButton
             End If
 
             e.Graphics.DrawString(Text & tx, Dialog5.fonty, New Drawing.SolidBrush(optbut.colc1), New Rectangle(Me.Left + xoff, Me.Top + yoff, Me.Width, Me.Height), sf)
-            ' Resetting here keeps the zoom and flip off the child items drawn next.
-            e.Graphics.ResetTransform()
+            ' Restoring here keeps the zoom and flip off the child items drawn next.
+            e.Graphics.Transform = shift
         End If
         MyBase.Display(e, xoff, yoff)
     End Sub

@@ -51,8 +51,11 @@ Class DisplayButton2
             If ifile IsNot Nothing AndAlso ifile.image IsNot Nothing AndAlso Integer.Parse(ifile.tb_states.Text) > 0 Then
                 Dim col As New System.Drawing.Imaging.ImageAttributes
                 Dim ColorMat As New System.Drawing.Imaging.ColorMatrix
-                Dim matrix1 As New System.Drawing.Drawing2D.Matrix
-                Dim matrix2 As New System.Drawing.Drawing2D.Matrix
+                ' The transforms start from the one the item is drawn with, which under Mono moves
+                ' a transparent child's background painting to the parent's origin.
+                Dim shift As System.Drawing.Drawing2D.Matrix = e.Graphics.Transform
+                Dim matrix1 As System.Drawing.Drawing2D.Matrix = e.Graphics.Transform
+                Dim matrix2 As System.Drawing.Drawing2D.Matrix = e.Graphics.Transform
 
                 Dim img As Integer = 0
                 ' The image holds one state row per image.Width\2 pixels, stacked downwards, and h
@@ -70,7 +73,7 @@ Class DisplayButton2
                             Case DBstate.unchecked
                             Case DBstate.checked
                                 ' The checked fallback dims the row, keeping more blue, and turns
-                                ' it 180 degrees about the button centre. matrix2 stays identity,
+                                ' it 180 degrees about the button centre. matrix2 stays unturned,
                                 ' so the text is not turned.
                                 If (h < 4) Then
                                     ColorMat.Matrix00 = CSng(160 / 255)
@@ -193,8 +196,8 @@ Class DisplayButton2
                 End If
                 e.Graphics.DrawString(Text & buttontext, Dialog5.fonty, New SolidBrush(optbut.colc1), New Rectangle(Left + xoff, Top + yoff, Width, Height), centerformat)
 
-                ' Clears the zoom and turn so the base drawing is not affected.
-                e.Graphics.ResetTransform()
+                ' Restores the transform so the zoom and turn do not reach the base drawing.
+                e.Graphics.Transform = shift
 
             End If
             MyBase.Display(e, xoff, yoff)

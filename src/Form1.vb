@@ -156,6 +156,7 @@ Public Class Form1
             ReadSettings(OpenFileDialog1.FileName, ConfigRows(), config_extra)
         Else
             ReadSettings(OpenFileDialog1.FileName, ThemeRows(), theme_extra)
+            Dialog5.ReadWindowColors(theme_extra)
         End If
     End Sub
 
@@ -165,7 +166,7 @@ Public Class Form1
         If sender Is MenuSaveConfig Then
             WriteSettings(SaveFileDialog1.FileName, ConfigRows(), config_extra)
         Else
-            WriteSettings(SaveFileDialog1.FileName, ThemeRows(), theme_extra)
+            WriteSettings(SaveFileDialog1.FileName, ThemeRows(), Dialog5.WindowColorLines(theme_extra))
         End If
     End Sub
 
@@ -250,5 +251,16 @@ Public Class Form1
     Private Sub MenuOverlay_Click(ByVal sender As Object, ByVal e As EventArgs) Handles MenuOverlay.Click
         Form4.Show()
         Form4.Activate()
+    End Sub
+
+    ''' <summary>
+    ''' The GUI menu wizard edits theme.txt's TO_ rows and window colours in place; Cancel puts
+    ''' back what they held.
+    ''' </summary>
+    Private Sub MenuGuiMenu_Click(ByVal sender As Object, ByVal e As EventArgs) Handles MenuGuiMenu.Click
+        Dialog5.Initialise()
+        Dialog5.PathChanged()
+        Dialog5.KeepValues()
+        If Dialog5.ShowDialog(Me) <> DialogResult.OK Then Dialog5.PutBack()
     End Sub
 End Class
