@@ -85,6 +85,17 @@ Partial Class Form1
         Me.GO_console_transparent = New CfgLoaderConfigurator.OptionRadio
         Me.TO_gui_text_outline = New CfgLoaderConfigurator.OptionColor
         Me.TO_gui_reflection = New CfgLoaderConfigurator.OptionReflect
+        Me.GameBox = New System.Windows.Forms.Panel
+        Me.GameList = New System.Windows.Forms.ListBox
+        Me.GameAdd = New System.Windows.Forms.Button
+        Me.GameOpen = New System.Windows.Forms.Button
+        Me.GameSave = New System.Windows.Forms.Button
+        Me.GameWdmLabel = New System.Windows.Forms.Label
+        Me.GameWdmFolder = New System.Windows.Forms.TextBox
+        Me.GameWdmBrowse = New System.Windows.Forms.Button
+        Me.GameDolLabel = New System.Windows.Forms.Label
+        Me.GameDol = New System.Windows.Forms.ComboBox
+        Me.FolderBrowserDialog1 = New System.Windows.Forms.FolderBrowserDialog
         Me.MenuStrip1.SuspendLayout()
         Me.Tabs.SuspendLayout()
         Me.SuspendLayout()
@@ -122,6 +133,7 @@ Partial Class Form1
         Me.Tabs.Name = "Tabs"
         Me.Tabs.Controls.Add(Me.GameTab)
         Me.GameTab.Controls.Add(Me.GamePanel)
+        Me.GameTab.Controls.Add(Me.GameBox)
         Me.GameTab.Name = "GameTab"
         Me.GameTab.Text = "Game options"
         Me.GamePanel.Dock = System.Windows.Forms.DockStyle.Fill
@@ -141,6 +153,90 @@ Partial Class Form1
         Me.ThemePanel.Dock = System.Windows.Forms.DockStyle.Fill
         Me.ThemePanel.AutoScroll = True
         Me.ThemePanel.Name = "ThemePanel"
+        '
+        'GameBox
+        '
+        Me.GameBox.Dock = System.Windows.Forms.DockStyle.Left
+        Me.GameBox.Name = "GameBox"
+        Me.GameBox.Size = New System.Drawing.Size(190, 500)
+        Me.GameBox.Controls.Add(Me.GameList)
+        Me.GameBox.Controls.Add(Me.GameAdd)
+        Me.GameBox.Controls.Add(Me.GameOpen)
+        Me.GameBox.Controls.Add(Me.GameSave)
+        Me.GameBox.Controls.Add(Me.GameWdmLabel)
+        Me.GameBox.Controls.Add(Me.GameWdmFolder)
+        Me.GameBox.Controls.Add(Me.GameWdmBrowse)
+        Me.GameBox.Controls.Add(Me.GameDolLabel)
+        Me.GameBox.Controls.Add(Me.GameDol)
+        '
+        'GameList
+        '
+        Me.GameList.Location = New System.Drawing.Point(4, 4)
+        Me.GameList.Name = "GameList"
+        Me.GameList.Size = New System.Drawing.Size(182, 238)
+        Me.GameList.Items.AddRange(New Object() {"Global (config.txt)"})
+        Me.ToolTips.SetToolTip(Me.GameList, "Select a game to show and change its own options in the rows, or Global for config.txt's")
+        '
+        'GameAdd
+        '
+        Me.GameAdd.Location = New System.Drawing.Point(4, 246)
+        Me.GameAdd.Name = "GameAdd"
+        Me.GameAdd.Size = New System.Drawing.Size(182, 23)
+        Me.GameAdd.Text = "Add titles.txt..."
+        Me.ToolTips.SetToolTip(Me.GameAdd, "Adds the games of a titles file (ID = Title a line), each starting from the global options")
+        '
+        'GameOpen
+        '
+        Me.GameOpen.Location = New System.Drawing.Point(4, 272)
+        Me.GameOpen.Name = "GameOpen"
+        Me.GameOpen.Size = New System.Drawing.Size(88, 23)
+        Me.GameOpen.Text = "Open..."
+        Me.ToolTips.SetToolTip(Me.GameOpen, "Reads the per-game settings file")
+        '
+        'GameSave
+        '
+        Me.GameSave.Location = New System.Drawing.Point(98, 272)
+        Me.GameSave.Name = "GameSave"
+        Me.GameSave.Size = New System.Drawing.Size(88, 23)
+        Me.GameSave.Text = "Save..."
+        Me.ToolTips.SetToolTip(Me.GameSave, "Writes the per-game settings file")
+        '
+        'GameWdmLabel
+        '
+        Me.GameWdmLabel.AutoSize = True
+        Me.GameWdmLabel.Location = New System.Drawing.Point(4, 302)
+        Me.GameWdmLabel.Name = "GameWdmLabel"
+        Me.GameWdmLabel.Text = "WDM folder:"
+        '
+        'GameWdmFolder
+        '
+        Me.GameWdmFolder.Location = New System.Drawing.Point(4, 318)
+        Me.GameWdmFolder.Name = "GameWdmFolder"
+        Me.GameWdmFolder.Size = New System.Drawing.Size(150, 20)
+        Me.ToolTips.SetToolTip(Me.GameWdmFolder, "Folder of the WDM files: ID.wdm, one DOL name a line")
+        '
+        'GameWdmBrowse
+        '
+        Me.GameWdmBrowse.Location = New System.Drawing.Point(158, 317)
+        Me.GameWdmBrowse.Name = "GameWdmBrowse"
+        Me.GameWdmBrowse.Size = New System.Drawing.Size(28, 22)
+        Me.GameWdmBrowse.Text = "..."
+        '
+        'GameDolLabel
+        '
+        Me.GameDolLabel.AutoSize = True
+        Me.GameDolLabel.Location = New System.Drawing.Point(4, 344)
+        Me.GameDolLabel.Name = "GameDolLabel"
+        Me.GameDolLabel.Text = "Alt DOL name:"
+        '
+        'GameDol
+        '
+        Me.GameDol.DropDownStyle = System.Windows.Forms.ComboBoxStyle.DropDownList
+        Me.GameDol.Enabled = False
+        Me.GameDol.Location = New System.Drawing.Point(4, 360)
+        Me.GameDol.Name = "GameDol"
+        Me.GameDol.Size = New System.Drawing.Size(182, 21)
+        Me.ToolTips.SetToolTip(Me.GameDol, "The DOL of the game's WDM file to start when its alt_dol is disc")
         '
         'GO_language
         '
@@ -516,4 +612,15 @@ Partial Class Form1
     Friend WithEvents GO_console_transparent As CfgLoaderConfigurator.OptionRadio
     Friend WithEvents TO_gui_text_outline As CfgLoaderConfigurator.OptionColor
     Friend WithEvents TO_gui_reflection As CfgLoaderConfigurator.OptionReflect
+    Friend WithEvents GameBox As System.Windows.Forms.Panel
+    Friend WithEvents GameList As System.Windows.Forms.ListBox
+    Friend WithEvents GameAdd As System.Windows.Forms.Button
+    Friend WithEvents GameOpen As System.Windows.Forms.Button
+    Friend WithEvents GameSave As System.Windows.Forms.Button
+    Friend WithEvents GameWdmLabel As System.Windows.Forms.Label
+    Friend WithEvents GameWdmFolder As System.Windows.Forms.TextBox
+    Friend WithEvents GameWdmBrowse As System.Windows.Forms.Button
+    Friend WithEvents GameDolLabel As System.Windows.Forms.Label
+    Friend WithEvents GameDol As System.Windows.Forms.ComboBox
+    Friend WithEvents FolderBrowserDialog1 As System.Windows.Forms.FolderBrowserDialog
 End Class

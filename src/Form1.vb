@@ -36,6 +36,9 @@ Public Class Form1
         GO_clear_patches.SetValues(New String() {"0", "1"}, New String() {"off", "on"})
         GO_block_ios_reload.SetValues(New String() {"0", "1"}, New String() {"off", "on"})
         GO_alt_dol.SetValues(New String() {"0", "1", "disc"}, New String() {"off", "sd", "disc"})
+        For Each rad As RadioButton In GO_alt_dol.arrrad
+            AddHandler rad.CheckedChanged, AddressOf OfferDols
+        Next
         GO_write_playlog.SetValues(New String() {"0", "1", "2", "3"}, New String() {"0", "1", "2", "3"})
         For Each onoff As OptionRadio In New OptionRadio() {GO_vidtv, GO_country_patch, GO_fix_002, GO_ocarina}
             onoff.SetValues(New String() {"0", "1"}, New String() {"off", "on"})
@@ -150,6 +153,7 @@ Public Class Form1
     End Sub
 
     Private Sub MenuOpen_Click(ByVal sender As Object, ByVal e As EventArgs) Handles MenuOpenConfig.Click, MenuOpenTheme.Click
+        GameList.SelectedIndex = 0
         OpenFileDialog1.FileName = If(sender Is MenuOpenConfig, "config.txt", "theme.txt")
         If OpenFileDialog1.ShowDialog() <> DialogResult.OK Then Return
         If sender Is MenuOpenConfig Then
@@ -160,6 +164,7 @@ Public Class Form1
     End Sub
 
     Private Sub MenuSave_Click(ByVal sender As Object, ByVal e As EventArgs) Handles MenuSaveConfig.Click, MenuSaveTheme.Click
+        GameList.SelectedIndex = 0
         SaveFileDialog1.FileName = If(sender Is MenuSaveConfig, "config.txt", "theme.txt")
         If SaveFileDialog1.ShowDialog() <> DialogResult.OK Then Return
         If sender Is MenuSaveConfig Then
@@ -251,4 +256,226 @@ Public Class Form1
         Form4.Show()
         Form4.Activate()
     End Sub
+
+    ''' <summary>
+    ''' The games with options of their own, listed beside the rows of the Game options tab.
+    ''' </summary>
+    Public games As New List(Of GameSettings)
+    ' The game the GO_ rows show, Nothing for the global options, which global_rows keeps while
+    ' a game is shown.
+    Private shown_game As GameSettings
+    Private global_rows As New List(Of String)
+
+    ''' <summary>
+    ''' The rows a game has options of its own for.
+    ''' </summary>
+    Private Function GameRows() As List(Of OptionBase)
+        Return New List(Of OptionBase)(New OptionBase() {GO_language, GO_video, GO_video_patch, GO_clear_patches, GO_vidtv, GO_country_patch, GO_fix_002, GO_ios, GO_block_ios_reload, GO_alt_dol, GO_ocarina, GO_hooktype, GO_write_playlog})
+    End Function
+
+    ''' <summary>
+    ''' Adds the games of a titles file ("ID = Title" a line) not listed yet, each starting from
+    ''' the global options; IDs shorter than four characters are skipped.
+    ''' </summary>
+    Friend Sub AddGames(ByVal fileName As String)
+        GameList.SelectedIndex = 0
+        For Each line As String In File.ReadAllLines(fileName)
+            Dim i As Integer = line.IndexOf("="c)
+            If i < 0 OrElse line.Substring(0, i).Trim().Length < 4 Then Continue For
+            Dim game As New GameSettings(line.Substring(i + 1).Trim(), line.Substring(0, i).Trim())
+            If Not games.Contains(game) Then games.Add(game)
+        Next
+        ListGames()
+    End Sub
+
+    Private Sub ListGames()
+        While GameList.Items.Count > 1
+            GameList.Items.RemoveAt(1)
+        End While
+        GameList.Items.AddRange(games.ToArray())
+    End Sub
+
+    ''' <summary>
+    ''' Keeps what the rows show (the global options, or the game's) and shows the selection's.
+    ''' </summary>
+    Private Sub GameList_SelectedIndexChanged(ByVal sender As Object, ByVal e As EventArgs) Handles GameList.SelectedIndexChanged
+        If shown_game Is Nothing Then
+            Dim text As New StringWriter()
+            For Each row As OptionBase In GameRows()
+                row.WriteOption(text, True)
+            Next
+            global_rows = New List(Of String)(text.ToString().Split(New String() {text.NewLine}, StringSplitOptions.RemoveEmptyEntries))
+        Else
+            KeepGame(shown_game)
+        End If
+        shown_game = TryCast(GameList.SelectedItem, GameSettings)
+        If shown_game Is Nothing Then
+            For Each row As OptionBase In GameRows()
+                row.cb.Checked = False
+                row.GoDefault()
+            Next
+            For Each line As String In global_rows
+                Dim eq As Integer = line.IndexOf("="c)
+                GameRows().Find(Function(r) r.OptionName = line.Substring(0, eq).Trim()).ReadOption(line.Substring(eq + 1).Trim(), True)
+            Next
+        Else
+            ShowGame(shown_game)
+        End If
+        OfferDols()
+    End Sub
+
+    ''' <summary>
+    ''' Takes the rows' choices into a game, read through a new entry made from them.
+    ''' </summary>
+    Private Sub KeepGame(ByVal game As GameSettings)
+        Dim now As New GameSettings(game.title, game.ID)
+        game.language = now.language
+        game.video = now.video
+        game.video_patch = now.video_patch
+        game.clear_patches = now.clear_patches
+        game.vidtv = now.vidtv
+        game.country = now.country
+        game.anti = now.anti
+        game.ios = now.ios
+        game.block = now.block
+        game.altdol = now.altdol
+        game.ocarina = now.ocarina
+        game.hooktype = now.hooktype
+        game.playlog = now.playlog
+    End Sub
+
+    Private Sub ShowGame(ByVal game As GameSettings)
+        For Each row As OptionBase In GameRows()
+            row.cb.Checked = True
+        Next
+        GO_language.combo.SelectedIndex = game.language
+        GO_video.combo.SelectedIndex = game.video
+        GO_ios.combo.SelectedIndex = game.ios
+        GO_hooktype.combo.SelectedIndex = game.hooktype
+        CheckRadio(GO_video_patch, game.video_patch)
+        CheckRadio(GO_clear_patches, game.clear_patches)
+        CheckRadio(GO_vidtv, If(game.vidtv, 1, 0))
+        CheckRadio(GO_country_patch, If(game.country, 1, 0))
+        CheckRadio(GO_fix_002, If(game.anti, 1, 0))
+        CheckRadio(GO_block_ios_reload, game.block)
+        CheckRadio(GO_alt_dol, game.altdol)
+        CheckRadio(GO_ocarina, If(game.ocarina, 1, 0))
+        CheckRadio(GO_write_playlog, game.playlog)
+    End Sub
+
+    ''' <summary>
+    ''' Checks the button of that index; an index past the buttons leaves none checked.
+    ''' </summary>
+    Private Sub CheckRadio(ByVal row As OptionRadio, ByVal index As Integer)
+        For i As Integer = 0 To row.arrrad.Length - 1
+            row.arrrad(i).Checked = (i = index)
+        Next
+    End Sub
+
+    ''' <summary>
+    ''' While a game is shown with alt_dol on disc, offers the DOL names of its WDM file (ID.wdm in
+    ''' the WDM folder).
+    ''' </summary>
+    Private Sub OfferDols() Handles GameWdmFolder.TextChanged
+        GameDol.Items.Clear()
+        GameDol.Enabled = shown_game IsNot Nothing AndAlso GO_alt_dol.arrrad(2).Checked
+        If Not GameDol.Enabled Then Return
+        Dim wdm As New WDMFile(Path.Combine(GameWdmFolder.Text, shown_game.ID & ".wdm"))
+        If File.Exists(wdm.filename) Then wdm.names = File.ReadAllLines(wdm.filename)
+        GameDol.Items.AddRange(wdm.names)
+        GameDol.SelectedIndex = Array.IndexOf(wdm.names, shown_game.altdolname)
+    End Sub
+
+    ''' <summary>
+    ''' altdolval is the name's line in the WDM file, the first being 1.
+    ''' </summary>
+    Private Sub GameDol_SelectionChangeCommitted(ByVal sender As Object, ByVal e As EventArgs) Handles GameDol.SelectionChangeCommitted
+        shown_game.altdolname = CStr(GameDol.SelectedItem)
+        shown_game.altdolval = GameDol.SelectedIndex + 1
+    End Sub
+
+    Private Sub GameWdmBrowse_Click(ByVal sender As Object, ByVal e As EventArgs) Handles GameWdmBrowse.Click
+        If FolderBrowserDialog1.ShowDialog() = DialogResult.OK Then GameWdmFolder.Text = FolderBrowserDialog1.SelectedPath
+    End Sub
+
+    Private Sub GameAdd_Click(ByVal sender As Object, ByVal e As EventArgs) Handles GameAdd.Click
+        OpenFileDialog1.FileName = "titles.txt"
+        If OpenFileDialog1.ShowDialog() = DialogResult.OK Then AddGames(OpenFileDialog1.FileName)
+    End Sub
+
+    Private Sub GameOpen_Click(ByVal sender As Object, ByVal e As EventArgs) Handles GameOpen.Click
+        OpenFileDialog1.FileName = "games.txt"
+        If OpenFileDialog1.ShowDialog() = DialogResult.OK Then ReadGames(OpenFileDialog1.FileName)
+    End Sub
+
+    Private Sub GameSave_Click(ByVal sender As Object, ByVal e As EventArgs) Handles GameSave.Click
+        SaveFileDialog1.FileName = "games.txt"
+        If SaveFileDialog1.ShowDialog() = DialogResult.OK Then WriteGames(SaveFileDialog1.FileName)
+    End Sub
+
+    Private Const TimeFormat As String = "yyyy-MM-dd HH:mm:ss"
+
+    ''' <summary>
+    ''' Writes each game as an "ID = " line, then a "name = value" line for each other field of
+    ''' GameSettings: flags as 0/1, favorite as a comma-separated list.
+    ''' </summary>
+    Friend Sub WriteGames(ByVal path As String)
+        If shown_game IsNot Nothing Then KeepGame(shown_game)
+        Using writer As New StreamWriter(path)
+            For Each game As GameSettings In games
+                writer.WriteLine("ID = " & game.ID)
+                For Each field As Reflection.FieldInfo In GetType(GameSettings).GetFields()
+                    Dim value As Object = field.GetValue(game)
+                    If TypeOf value Is Boolean Then value = If(CBool(value), 1, 0)
+                    If TypeOf value Is DateTime Then value = CDate(value).ToString(TimeFormat, Globalization.CultureInfo.InvariantCulture)
+                    If TypeOf value Is Specialized.StringCollection Then
+                        Dim names(game.favorite.Count - 1) As String
+                        game.favorite.CopyTo(names, 0)
+                        value = String.Join(",", names)
+                    End If
+                    If field.Name <> "ID" Then writer.WriteLine("{0} = {1}", field.Name, value)
+                Next
+            Next
+        End Using
+    End Sub
+
+    ''' <summary>
+    ''' Replaces the games with those of a file WriteGames wrote; a field a game's lines leave out
+    ''' keeps the global option. # comments, lines without "=" and unknown names are skipped; a
+    ''' bad value asks whether to go on. Returns False when the user stops.
+    ''' </summary>
+    Friend Function ReadGames(ByVal path As String) As Boolean
+        GameList.SelectedIndex = 0
+        games.Clear()
+        Dim game As GameSettings = Nothing
+        Try
+            For Each line As String In File.ReadAllLines(path)
+                Dim eq As Integer = line.IndexOf("="c)
+                If line.Trim().StartsWith("#") OrElse eq <= 0 Then Continue For
+                Dim field As Reflection.FieldInfo = GetType(GameSettings).GetField(line.Substring(0, eq).Trim())
+                Dim value As String = line.Substring(eq + 1).Trim()
+                Try
+                    If field Is Nothing Then
+                    ElseIf field.Name = "ID" Then
+                        game = New GameSettings("", value)
+                        If Not games.Contains(game) Then games.Add(game)
+                    ElseIf field.FieldType Is GetType(Specialized.StringCollection) Then
+                        game.favorite.Clear()
+                        game.favorite.AddRange(value.Split(New Char() {","c}, StringSplitOptions.RemoveEmptyEntries))
+                    ElseIf field.FieldType Is GetType(DateTime) Then
+                        game.time = DateTime.ParseExact(value, TimeFormat, Globalization.CultureInfo.InvariantCulture)
+                    ElseIf field.FieldType Is GetType(Boolean) Then
+                        field.SetValue(game, value = "1")
+                    Else
+                        field.SetValue(game, Convert.ChangeType(value, field.FieldType, Globalization.CultureInfo.InvariantCulture))
+                    End If
+                Catch ex As Exception
+                    If Option_Error(line & vbCrLf & ex.Message) = MsgBoxResult.No Then Return False
+                End Try
+            Next
+        Finally
+            ListGames()
+        End Try
+        Return True
+    End Function
 End Class

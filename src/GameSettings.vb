@@ -67,10 +67,10 @@ Public Class GameSettings
         Else
             block = 2
         End If
-        ' Radio buttons 1 and 2 both map to 1, so altdol only takes the values 0 to 2.
+        ' off, sd and disc give 0, 1 and 2.
         If Form1.GO_alt_dol.arrrad(0).Checked = True Then
             altdol = 0
-        ElseIf Form1.GO_alt_dol.arrrad(1).Checked = True OrElse Form1.GO_alt_dol.arrrad(2).Checked = True Then
+        ElseIf Form1.GO_alt_dol.arrrad(1).Checked = True Then
             altdol = 1
         Else
             altdol = 2
