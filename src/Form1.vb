@@ -478,4 +478,40 @@ Public Class Form1
         End Try
         Return True
     End Function
+
+    ''' <summary>
+    ''' Tools > Profiles: edits the names of profile_names in Dialog1; OK writes them back.
+    ''' </summary>
+    Private Sub MenuProfiles_Click(ByVal sender As Object, ByVal e As EventArgs) Handles MenuProfiles.Click
+        Dialog1.profile_lb.Items.Clear()
+        For Each name As String In GO_profile_names.text_.Text.Split(New Char() {","c}, StringSplitOptions.RemoveEmptyEntries)
+            Dialog1.profile_lb.Items.Add(New profile(name.Trim(), name.Trim()))
+        Next
+        If Dialog1.ShowDialog(Me) = DialogResult.OK Then TakeProfiles(Dialog1.profile_lb.Items)
+    End Sub
+
+    ''' <summary>
+    ''' Writes the profiles' names into profile_names in their order (ticked, so Save writes it)
+    ''' and carries each rename into the games' favorite lists; a name profile_names held that no
+    ''' profile keeps is dropped from them.
+    ''' </summary>
+    Friend Sub TakeProfiles(ByVal profiles As IList)
+        Dim old() As String = Array.ConvertAll(GO_profile_names.text_.Text.Split(","c), Function(name) name.Trim())
+        Dim names As New List(Of String)
+        For Each p As profile In profiles
+            names.Add(p.new_name)
+        Next
+        For Each game As GameSettings In games
+            Dim kept As New Specialized.StringCollection
+            For Each favorite As String In game.favorite
+                If Array.IndexOf(old, favorite) < 0 Then kept.Add(favorite)
+                For Each p As profile In profiles
+                    If p.old_name = favorite Then kept.Add(p.new_name)
+                Next
+            Next
+            game.favorite = kept
+        Next
+        GO_profile_names.text_.Text = String.Join(",", names.ToArray())
+        GO_profile_names.cb.Checked = True
+    End Sub
 End Class
