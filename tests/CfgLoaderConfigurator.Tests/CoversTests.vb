@@ -25,6 +25,11 @@ Public Class CoversTests
         covers.Path_Disc.Text = Path.Combine("*base*", "disc")
         covers.Path_Full.Text = Path.Combine("*base*", "full")
         covers.AddTitles(titles)
+        ' Mono throws when a preview's location changes while its last load still runs.
+        For wait As Integer = 1 To 20
+            Application.DoEvents()
+            Threading.Thread.Sleep(25)
+        Next
         Return covers
     End Function
 

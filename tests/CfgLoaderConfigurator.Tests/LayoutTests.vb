@@ -13,6 +13,7 @@ Public Class LayoutTests
         Dim failure As Exception = Nothing
         Dim t As New Timer With {.Interval = 200}
         AddHandler t.Tick, Sub()
+                               If Not My.MyProject.Forms.Form2.Visible Then Return
                                t.Stop()
                                Try
                                    act(My.MyProject.Forms.Form2)

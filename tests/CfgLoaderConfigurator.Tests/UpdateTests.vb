@@ -34,6 +34,7 @@ Public Class UpdateTests
         Dim timer As New System.Windows.Forms.Timer()
         timer.Interval = 300
         AddHandler timer.Tick, Sub()
+                                   If Not dlg.Visible Then Return
                                    timer.Stop()
                                    shown = dlg.notes.Text
                                    title = dlg.Text
