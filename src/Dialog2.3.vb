@@ -582,7 +582,8 @@ Partial Public Class Dialog2
                 End If
             Next
         End Using
-        UpdateSelected()
+        ' Only the selected game's covers are on show.
+        If row.Selected Then UpdateSelected()
     End Sub
 
     ''' <summary>
