@@ -102,36 +102,40 @@ Public Class Form1
     ''' the user stops at an error.
     ''' </summary>
     Public Function ReadSettings(ByVal path As String, ByVal rows As List(Of OptionBase), ByVal extra As List(Of String)) As Boolean
+        Using reader As New StreamReader(path)
+            Return ReadSettings(reader, rows, extra)
+        End Using
+    End Function
+
+    Private Function ReadSettings(ByVal reader As TextReader, ByVal rows As List(Of OptionBase), ByVal extra As List(Of String)) As Boolean
         extra.Clear()
         For Each row As OptionBase In rows
             row.cb.Checked = False
             row.GoDefault()
         Next
-        Using reader As New StreamReader(path)
-            Dim line As String = reader.ReadLine()
-            While line IsNot Nothing
-                Dim trimmed As String = line.Trim()
-                If trimmed.Length > 0 AndAlso Not trimmed.StartsWith("#") Then
-                    Dim eq As Integer = trimmed.IndexOf("="c)
-                    Dim row As OptionBase = Nothing
-                    If eq > 0 Then row = rows.Find(Function(r) r.OptionName = trimmed.Substring(0, eq).Trim())
-                    If row Is Nothing Then
-                        extra.Add(line)
-                    Else
-                        Try
-                            row.ReadOption(trimmed.Substring(eq + 1).Trim(), False)
-                        Catch ex As OptionException
-                            ' The list rows have asked already before they throw.
-                            If TypeOf row Is OptionCombo OrElse TypeOf row Is OptionRadio Then Return False
-                            If Option_Error(line & vbCrLf & strings(ex.errno)) = MsgBoxResult.No Then Return False
-                        Catch ex As Exception
-                            If Option_Error(line & vbCrLf & ex.Message) = MsgBoxResult.No Then Return False
-                        End Try
-                    End If
+        Dim line As String = reader.ReadLine()
+        While line IsNot Nothing
+            Dim trimmed As String = line.Trim()
+            If trimmed.Length > 0 AndAlso Not trimmed.StartsWith("#") Then
+                Dim eq As Integer = trimmed.IndexOf("="c)
+                Dim row As OptionBase = Nothing
+                If eq > 0 Then row = rows.Find(Function(r) r.OptionName = trimmed.Substring(0, eq).Trim())
+                If row Is Nothing Then
+                    extra.Add(line)
+                Else
+                    Try
+                        row.ReadOption(trimmed.Substring(eq + 1).Trim(), False)
+                    Catch ex As OptionException
+                        ' The list rows have asked already before they throw.
+                        If TypeOf row Is OptionCombo OrElse TypeOf row Is OptionRadio Then Return False
+                        If Option_Error(line & vbCrLf & strings(ex.errno)) = MsgBoxResult.No Then Return False
+                    Catch ex As Exception
+                        If Option_Error(line & vbCrLf & ex.Message) = MsgBoxResult.No Then Return False
+                    End Try
                 End If
-                line = reader.ReadLine()
-            End While
-        End Using
+            End If
+            line = reader.ReadLine()
+        End While
         Return True
     End Function
 
@@ -284,7 +288,7 @@ Public Class Form1
     ' The game the GO_ rows show, Nothing for the global options, which global_rows keeps while
     ' a game is shown.
     Private shown_game As GameSettings
-    Private global_rows As New List(Of String)
+    Private global_rows As String = ""
 
     ''' <summary>
     ''' The rows a game has options of its own for.
@@ -324,20 +328,13 @@ Public Class Form1
             For Each row As OptionBase In GameRows()
                 row.WriteOption(text, True)
             Next
-            global_rows = New List(Of String)(text.ToString().Split(New String() {text.NewLine}, StringSplitOptions.RemoveEmptyEntries))
+            global_rows = text.ToString()
         Else
             KeepGame(shown_game)
         End If
         shown_game = TryCast(GameList.SelectedItem, GameSettings)
         If shown_game Is Nothing Then
-            For Each row As OptionBase In GameRows()
-                row.cb.Checked = False
-                row.GoDefault()
-            Next
-            For Each line As String In global_rows
-                Dim eq As Integer = line.IndexOf("="c)
-                GameRows().Find(Function(r) r.OptionName = line.Substring(0, eq).Trim()).ReadOption(line.Substring(eq + 1).Trim(), True)
-            Next
+            ReadSettings(New StringReader(global_rows), GameRows(), New List(Of String))
         Else
             ShowGame(shown_game)
         End If
