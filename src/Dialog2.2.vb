@@ -7,17 +7,19 @@ Partial Class Dialog2
     Inherits System.Windows.Forms.Form
 
 
-    Private Sub ButtonAll_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ButtonAll.Click
+    Private Sub ButtonAll_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ButtonAll.Click, ButtonSelected.Click
         ' One writer collects the report for every row, and the result is shown once at the end.
         Dim stw As New StringWriter
+        ' ButtonSelected does the same over the selected rows only.
+        Dim rows As IList = If(sender Is ButtonSelected, CType(games.SelectedRows, IList), games.Rows)
 
         Prog.Visible = True
         Prog.Value = 0
         ' One Increment per row, so the bar is full after the last row.
-        Prog.Maximum = games.RowCount
+        Prog.Maximum = rows.Count
 
 
-        For Each row In games.Rows
+        For Each row In rows
             Dim _types(3) As Boolean
 
             ' A kind is requested only when its checkbox is ticked and either Mode_All is on or

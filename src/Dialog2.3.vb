@@ -475,26 +475,6 @@ Partial Public Class Dialog2
         End If
     End Sub
 
-    Private Sub ButtonSelected_Click(sender As Object, e As EventArgs) Handles ButtonSelected.Click
-        ' As ButtonAll_Click, over the selected rows only.
-        Dim stw As New StringWriter
-        Prog.Visible = True
-        Prog.Value = 0
-        Prog.Maximum = games.SelectedRows.Count
-        For Each row As DataGridViewRow In games.SelectedRows
-            Dim _types(3) As Boolean
-            _types(0) = Type_2D.Checked AndAlso (Mode_All.Checked OrElse Not CBool(row.Cells("column_2d").Value))
-            _types(1) = Type_3D.Checked AndAlso (Mode_All.Checked OrElse Not CBool(row.Cells("column_3d").Value))
-            _types(2) = Type_Disc.Checked AndAlso (Mode_All.Checked OrElse Not CBool(row.Cells("column_disc").Value))
-            _types(3) = Type_Full.Checked AndAlso (Mode_All.Checked OrElse Not CBool(row.Cells("column_full").Value))
-            DownloadCovers(row, _types, stw)
-            Prog.Increment(1)
-        Next
-        Dim _result As String = stw.ToString()
-        If _result.Length = 0 Then _result = strings(4)
-        MsgBox(strings(5) & vbNewLine & _result)
-    End Sub
-
     Private Sub ButtonReset_Click(sender As Object, e As EventArgs) Handles ButtonReset.Click
         games.Rows.Clear()
         game_list.Clear()
