@@ -109,6 +109,8 @@ Public Class Form1
 
     Private Function ReadSettings(ByVal reader As TextReader, ByVal rows As List(Of OptionBase), ByVal extra As List(Of String)) As Boolean
         extra.Clear()
+        ' A list with the focus would take the defaults below for a user's choice and tick its row.
+        Tabs.Focus()
         For Each row As OptionBase In rows
             row.cb.Checked = False
             row.GoDefault()
@@ -457,9 +459,19 @@ Public Class Form1
     End Sub
 
     ''' <summary>
+    ''' The positions that the row of each GameSettings field takes: from the first number to the
+    ''' one before the second; a list's -1 stands for none.
+    ''' </summary>
+    Private Function Choices() As Dictionary(Of String, Integer())
+        Return New Dictionary(Of String, Integer()) From {{"language", {-1, GO_language.combo.Items.Count}}, {"video", {-1, GO_video.combo.Items.Count}}, {"ios", {-1, GO_ios.combo.Items.Count}}, {"hooktype", {-1, GO_hooktype.combo.Items.Count}}, _
+            {"video_patch", {0, GO_video_patch.arrrad.Length}}, {"clear_patches", {0, GO_clear_patches.arrrad.Length}}, {"block", {0, GO_block_ios_reload.arrrad.Length}}, {"altdol", {0, GO_alt_dol.arrrad.Length}}, {"playlog", {0, GO_write_playlog.arrrad.Length}}}
+    End Function
+
+    ''' <summary>
     ''' Replaces the games with those of a file WriteGames wrote; a field a game's lines leave out
-    ''' keeps the global option. # comments, lines without "=" and unknown names are skipped; a
-    ''' bad value asks whether to go on. Returns False when the user stops.
+    ''' keeps the global option. # comments, lines without "=", unknown names and games whose ID is
+    ''' shorter than four characters are skipped; a bad value, or a position past its row's choices,
+    ''' asks whether to go on. Returns False when the user stops.
     ''' </summary>
     Friend Function ReadGames(ByVal path As String) As Boolean
         GameList.SelectedIndex = 0
@@ -472,10 +484,10 @@ Public Class Form1
                 Dim field As Reflection.FieldInfo = GetType(GameSettings).GetField(line.Substring(0, eq).Trim())
                 Dim value As String = line.Substring(eq + 1).Trim()
                 Try
-                    If field Is Nothing Then
+                    If field Is Nothing OrElse (game Is Nothing AndAlso field.Name <> "ID") Then
                     ElseIf field.Name = "ID" Then
-                        game = New GameSettings("", value)
-                        If Not games.Contains(game) Then games.Add(game)
+                        game = If(value.Length < 4, Nothing, New GameSettings("", value))
+                        If game IsNot Nothing AndAlso Not games.Contains(game) Then games.Add(game)
                     ElseIf field.FieldType Is GetType(Specialized.StringCollection) Then
                         game.favorite.Clear()
                         game.favorite.AddRange(value.Split(New Char() {","c}, StringSplitOptions.RemoveEmptyEntries))
@@ -483,6 +495,8 @@ Public Class Form1
                         game.time = DateTime.ParseExact(value, TimeFormat, Globalization.CultureInfo.InvariantCulture)
                     ElseIf field.FieldType Is GetType(Boolean) Then
                         field.SetValue(game, value = "1")
+                    ElseIf Choices.ContainsKey(field.Name) AndAlso (CInt(value) < Choices(field.Name)(0) OrElse CInt(value) >= Choices(field.Name)(1)) Then
+                        Throw New ArgumentException(strings(3))
                     Else
                         field.SetValue(game, Convert.ChangeType(value, field.FieldType, Globalization.CultureInfo.InvariantCulture))
                     End If

@@ -60,4 +60,43 @@ Public Class GameSettingsTests
         main.GameList.SelectedIndex = 0
         File.Delete(Path.Combine(Path.GetTempPath(), "SMNE01.wdm"))
     End Sub
+
+    <Fact>
+    Public Sub BackToGlobalKeepsItsTicksAndABadGamesFileAsksOrSkips()
+        Dim main As Form1 = My.MyProject.Forms.Form1
+        main.Show()
+        main.GameList.SelectedIndex = 0
+        main.GO_hooktype.cb.Checked = False
+        main.games.Clear()
+        main.AddGames(TextFile("SMNE01 = Mario"))
+        main.GameList.SelectedIndex = 1
+        main.GO_hooktype.combo.Focus()
+        main.GO_hooktype.combo.SelectedIndex = 2
+        main.GameList.SelectedIndex = 0
+        Assert.False(main.GO_hooktype.cb.Checked)
+        Dim asked As Integer = 0
+        Dim timer As New Timer With {.Interval = 200}
+        AddHandler timer.Tick, Sub()
+                                   For Each f As Form In Application.OpenForms.Cast(Of Form).ToArray()
+                                       If f IsNot main AndAlso f.Visible Then
+                                           For Each b As Control In f.Controls
+                                               If TypeOf b Is Button AndAlso b.Text.Contains("Yes") Then
+                                                   asked += 1
+                                                   CType(b, Button).PerformClick()
+                                               End If
+                                           Next
+                                       End If
+                                   Next
+                               End Sub
+        timer.Start()
+        Assert.True(main.ReadGames(TextFile("ID = AB", "language = 2", "ID = RMCE01", "language = 99", "video_patch = 7", "ID = SB4E01", "hooktype = 1")))
+        timer.Stop()
+        Assert.Equal(2, asked)
+        Assert.Equal(2, main.games.Count)
+        Assert.Equal(main.GO_language.combo.SelectedIndex, main.games(0).language)
+        main.GameList.SelectedIndex = 1
+        main.GameList.SelectedIndex = 0
+        main.AddGames(TextFile("RMCE02 = Kart again", "SMNE01 = Mario"))
+        Assert.Equal(3, main.games.Count)
+    End Sub
 End Class
