@@ -325,30 +325,31 @@ Public Class Dialog5
     End Sub
 
     Private Sub nudb_ValueChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles nudb.ValueChanged
-        ' Only a user edit, with the spinner focused, ticks the box. The reset in
-        ' cbb_CheckedChanged sets Value while the checkbox has focus, so it does not re-tick it.
-        If nudb.Focused Then cbb.Checked = True
+        ' A change the user makes in the shown wizard ticks the box; focus cannot tell, as Mono's
+        ' spinner arrows take none and a typed value comes in as the focus leaves. The code sets
+        ' Value while the wizard is hidden, or in the resets below after the colour holds it.
+        If Visible AndAlso nudb.Value <> colb.BackColor.A Then cbb.Checked = True
         colb.BackColor = System.Drawing.Color.FromArgb(Convert.ToInt32(nudb.Value), colb.BackColor.R, colb.BackColor.G, colb.BackColor.B)
     End Sub
 
     Private Sub nudp_ValueChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles nudp.ValueChanged
-        If nudp.Focused Then cbp.Checked = True
+        If Visible AndAlso nudp.Value <> colp.BackColor.A Then cbp.Checked = True
         colp.BackColor = System.Drawing.Color.FromArgb(Convert.ToInt32(nudp.Value), colp.BackColor.R, colp.BackColor.G, colp.BackColor.B)
     End Sub
 
     Private Sub cbb_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cbb.CheckedChanged
         If Not cbb.Checked Then
             ' Unticking restores the default of white at alpha 128.
-            nudb.Value = 128
             colb.BackColor = System.Drawing.Color.FromArgb(128, 255, 255, 255)
+            nudb.Value = 128
         End If
     End Sub
 
     Private Sub cbp_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cbp.CheckedChanged
         If Not cbp.Checked Then
             ' The popup default alpha is 176, not 128.
-            nudp.Value = 176
             colp.BackColor = System.Drawing.Color.FromArgb(176, 255, 255, 255)
+            nudp.Value = 176
         End If
     End Sub
 

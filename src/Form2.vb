@@ -46,7 +46,7 @@ Public Class Form2
 
     ''' <summary>
     ''' Reads the language file on the first call, then takes the values and ticks of the main
-    ''' window's rows. Call it before each ShowDialog.
+    ''' window's rows, with no corner button pressed. Call it before each ShowDialog.
     ''' </summary>
     Public Sub Initialise()
         If Not loaded Then
@@ -99,6 +99,9 @@ Public Class Form2
         Me.Text = strings(0)
 
         loading = True
+        For Each b As CheckBox In New CheckBox() {tlcn_but, brcn_but, tlcv_but, brcv_but}
+            b.Checked = False
+        Next
         ' Both console ticks stand for the one console_coords row, as do fg/bg and the selected
         ' pair for theirs.
         With Form1.GO_console_coords

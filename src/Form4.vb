@@ -298,6 +298,16 @@ Public Class Form4
     End Sub
 
     ''' <summary>
+    ''' The title bar's close box does what Close does.
+    ''' </summary>
+    Private Sub Form4_FormClosing(ByVal sender As Object, ByVal e As FormClosingEventArgs) Handles Me.FormClosing
+        If e.CloseReason = CloseReason.UserClosing Then
+            e.Cancel = True
+            But_Exit_Click(sender, e)
+        End If
+    End Sub
+
+    ''' <summary>
     ''' Show is modeless, so the wizard stays usable while F5 is open.
     ''' </summary>
     Private Sub But_inst_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles But_inst.Click

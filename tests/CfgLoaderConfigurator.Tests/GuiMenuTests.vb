@@ -61,7 +61,6 @@ Public Class GuiMenuTests
         wiz.ReadWindowColors(main.theme_extra)
         InWizard(Sub()
                      wiz.Buttonoptions1.nudx.Value = 50
-                     wiz.cbb.Checked = True
                      wiz.nudb.Value = 200
                      wiz.OK_Button.PerformClick()
                  End Sub)
@@ -72,6 +71,7 @@ Public Class GuiMenuTests
                      wiz.Buttonoptions1.nudx.Value = 300
                      wiz.TO_gui_text_color_menu.cb.Checked = False
                      wiz.cbp.Checked = False
+                     Assert.False(wiz.cbp.Checked)
                      wiz.Cancel_Button.PerformClick()
                  End Sub)
         main.WriteSettings(path, main.ThemeRows(), wiz.WindowColorLines(main.theme_extra))

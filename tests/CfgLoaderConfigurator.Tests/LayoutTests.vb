@@ -78,6 +78,10 @@ Public Class LayoutTests
         Assert.Equal("console_coords = 200,100,480,320", Saved(main)(0))
         Assert.False(main.GO_console_color.cb.Checked)
         Assert.Equal({15D, 0D}, {main.GO_console_color.nud1.Value, main.GO_console_color.nud2.Value})
+        Layout(config, Sub(wiz)
+                           Assert.False(wiz.brcn_but.Checked)
+                           wiz.Button7.PerformClick()
+                       End Sub)
     End Sub
 
     <Fact>

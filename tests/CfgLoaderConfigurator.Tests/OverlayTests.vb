@@ -51,7 +51,9 @@ Public Class OverlayTests
         Assert.False(wiz.Visible OrElse inst.Visible)
         My.MyProject.Forms.Form1.MenuOverlay.PerformClick()
         Assert.Same(wiz, My.MyProject.Forms.Form4)
-        wiz.But_Exit.PerformClick()
+        wiz.But_inst.PerformClick()
+        wiz.Close()
+        Assert.False(wiz.IsDisposed OrElse wiz.Visible OrElse inst.Visible)
     End Sub
 
     <Theory>
