@@ -66,10 +66,10 @@ Partial Class Dialog2
             ' The full-ID file is checked before the four-character file, so it wins when both
             ' exist.
             If File.Exists(path2D) Then
-                Image_2D.ImageLocation = path2D
+                ShowCover(Image_2D, path2D)
                 games.SelectedRows(0).Cells("column_2d").Value = True
             ElseIf File.Exists(path2D_2) Then
-                Image_2D.ImageLocation = path2D_2
+                ShowCover(Image_2D, path2D_2)
                 games.SelectedRows(0).Cells("column_2d").Value = True
             Else
                 Image_2D.Image = My.Resources.noimage2D
@@ -81,10 +81,10 @@ Partial Class Dialog2
             Dim path3D = Path.Combine(Path_3D.Text.Replace("*base*", Path_Base.Text), games.SelectedRows(0).Cells("column_ID").Value & ".png")
             Dim path3D_2 = Path.Combine(Path_3D.Text.Replace("*base*", Path_Base.Text), games.SelectedRows(0).Cells("column_ID").Value.ToString().Substring(0, 4) & ".png")
             If File.Exists(path3D) Then
-                Image_3D.ImageLocation = path3D
+                ShowCover(Image_3D, path3D)
                 games.SelectedRows(0).Cells("column_3d").Value = True
             ElseIf File.Exists(path3D_2) Then
-                Image_3D.ImageLocation = path3D_2
+                ShowCover(Image_3D, path3D_2)
                 games.SelectedRows(0).Cells("column_3d").Value = True
             Else
                 Image_3D.Image = My.Resources.noimage3D
@@ -94,10 +94,10 @@ Partial Class Dialog2
             Dim pathDisc = Path.Combine(Path_Disc.Text.Replace("*base*", Path_Base.Text), games.SelectedRows(0).Cells("column_ID").Value & ".png")
             Dim pathDisc_2 = Path.Combine(Path_Disc.Text.Replace("*base*", Path_Base.Text), games.SelectedRows(0).Cells("column_ID").Value.ToString().Substring(0, 4) & ".png")
             If File.Exists(pathDisc) Then
-                Image_disc.ImageLocation = pathDisc
+                ShowCover(Image_disc, pathDisc)
                 games.SelectedRows(0).Cells("column_disc").Value = True
             ElseIf File.Exists(pathDisc_2) Then
-                Image_disc.ImageLocation = pathDisc_2
+                ShowCover(Image_disc, pathDisc_2)
                 games.SelectedRows(0).Cells("column_disc").Value = True
             Else
                 Image_disc.Image = My.Resources.noimageDisc
@@ -107,10 +107,10 @@ Partial Class Dialog2
             Dim pathFull = Path.Combine(Path_Full.Text.Replace("*base*", Path_Base.Text), games.SelectedRows(0).Cells("column_ID").Value & ".png")
             Dim pathFull_2 = Path.Combine(Path_Full.Text.Replace("*base*", Path_Base.Text), games.SelectedRows(0).Cells("column_ID").Value.ToString().Substring(0, 4) & ".png")
             If File.Exists(pathFull) Then
-                Image_full.ImageLocation = pathFull
+                ShowCover(Image_full, pathFull)
                 games.SelectedRows(0).Cells("column_full").Value = True
             ElseIf File.Exists(pathFull_2) Then
-                Image_full.ImageLocation = pathFull_2
+                ShowCover(Image_full, pathFull_2)
                 games.SelectedRows(0).Cells("column_full").Value = True
             Else
                 ' The full kind reuses the 2D placeholder image.
@@ -355,9 +355,9 @@ Partial Class Dialog2
             ' order wins.
             If item.Selected Then
                 If File.Exists(fileName) Then
-                    image.ImageLocation = fileName
+                    ShowCover(image, fileName)
                 ElseIf File.Exists(fileName_2) Then
-                    image.ImageLocation = fileName_2
+                    ShowCover(image, fileName_2)
                 Else
                     image.Image = noimage
                 End If

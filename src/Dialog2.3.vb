@@ -80,13 +80,13 @@ Partial Public Class Dialog2
                 ' Preview priority differs from the check order: full ID in the folder, then in
                 ' the parent, then the four-character name in the folder, then in the parent.
                 If File.Exists(imagepath_fullres) Then
-                    picture.ImageLocation = imagepath_fullres
+                    ShowCover(picture, imagepath_fullres)
                 ElseIf File.Exists(imagepath_fullres2) Then
-                    picture.ImageLocation = imagepath_fullres2
+                    ShowCover(picture, imagepath_fullres2)
                 ElseIf File.Exists(imagepath_hires) Then
-                    picture.ImageLocation = imagepath_hires
+                    ShowCover(picture, imagepath_hires)
                 ElseIf File.Exists(imagepath_hires2) Then
-                    picture.ImageLocation = imagepath_hires2
+                    ShowCover(picture, imagepath_hires2)
                 Else
                     picture.Image = noimage
                 End If
@@ -239,9 +239,19 @@ Partial Public Class Dialog2
         Path_Base.Text = Path_Base.Text.TrimEnd("/"c)
     End Sub
 
+    ''' <summary>
+    ''' Shows a cover file in a preview, loaded before this returns: setting ImageLocation starts an
+    ''' asynchronous load, and on Mono the next one throws while it still runs. LoadCompleted
+    ''' follows only asynchronous loads, so the full preview's handler is called here. Mono reads
+    ''' the file natively, by its full path: the one that has a "\" in a folder box turned to "/".
+    ''' </summary>
+    Private Sub ShowCover(ByVal picture As PictureBox, ByVal file As String)
+        picture.Load(Path.GetFullPath(file))
+        If picture Is Image_full Then Image_full_LoadCompleted(picture, Nothing)
+    End Sub
+
     Private Sub Image_full_LoadCompleted(sender As Object, e As System.ComponentModel.AsyncCompletedEventArgs) Handles Image_full.LoadCompleted
-        ' This runs only after an asynchronous load through ImageLocation, and it shows the pixel
-        ' size of the full-resolution preview.
+        ' This runs after ShowCover loads the full-resolution preview, and it shows its pixel size.
         FixFullRes.Text = Image_full.Image.Width & " x " & Image_full.Image.Height
     End Sub
 
@@ -564,6 +574,7 @@ Partial Public Class Dialog2
         End Using
         ' Only the selected game's covers are on show.
         If row.Selected Then UpdateSelected()
+        UpdateCounts(False)
     End Sub
 
     ''' <summary>

@@ -25,18 +25,15 @@ Public Class CoversTests
         covers.Path_Disc.Text = Path.Combine("*base*", "disc")
         covers.Path_Full.Text = Path.Combine("*base*", "full")
         covers.AddTitles(titles)
-        ' Mono throws when a preview's location changes while its last load still runs.
-        For wait As Integer = 1 To 20
-            Application.DoEvents()
-            Threading.Thread.Sleep(25)
-        Next
         Return covers
     End Function
 
     <Fact>
     Public Sub AddingFromATitlesFileListsEachNewGameAndTicksTheCoversOnDisk()
-        Directory.CreateDirectory(Path.Combine(base, "3d"))
-        Png(Path.Combine(base, "3d", "BBBB01.png"))
+        For Each kind As String In {"3d", "full"}
+            Directory.CreateDirectory(Path.Combine(base, kind))
+            Png(Path.Combine(base, kind, "BBBB01.png"))
+        Next
         Dim covers As Dialog2 = Wizard()
         Assert.Equal(2, covers.games.RowCount)
         Assert.Equal("Beta", covers.games.Rows(1).Cells("column_titles").Value)
@@ -45,6 +42,12 @@ Public Class CoversTests
         Assert.True(covers.game_list.Contains("BBBB01") AndAlso covers.game_list.Contains("BBBB"))
         Assert.Equal("Game Titles: (2)", covers.column_titles.HeaderText)
         Assert.Equal("1 Missing", covers.Label_Miss3D.Text)
+        ' Remove shows the next game's covers at once, while Alpha's previews may still be loading.
+        covers.games.Rows(0).Selected = True
+        covers.ButtonRemove.PerformClick()
+        Assert.Equal("Game Titles: (1)", covers.column_titles.HeaderText)
+        Assert.Equal(1, covers.games.RowCount)
+        Assert.Equal("4 x 4", covers.FixFullRes.Text)
         covers.Close()
         Directory.Delete(base, True)
     End Sub
@@ -73,8 +76,11 @@ Public Class CoversTests
         Assert.False(File.Exists(Path.Combine(base, "2d", "BBBB01.png")))
         Assert.True(CBool(covers.games.Rows(0).Cells("column_2d").Value))
         Assert.False(CBool(covers.games.Rows(1).Cells("column_2d").Value))
-        covers.UpdateCounts(False)
         Assert.Equal("1 Missing", covers.Label_Miss2D.Text)
+        ' The server is gone: the report says so.
+        Dim failed As New StringWriter
+        covers.DownloadCovers(covers.games.Rows(0), {True, False, False, False}, failed)
+        Assert.StartsWith("There was an error: ", failed.ToString())
         covers.Close()
         Directory.Delete(base, True)
     End Sub
