@@ -242,8 +242,8 @@ Partial Public Class Dialog2
     ''' <summary>
     ''' Shows a cover file in a preview, loaded before this returns: setting ImageLocation starts an
     ''' asynchronous load, and on Mono the next one throws while it still runs. LoadCompleted
-    ''' follows only asynchronous loads, so the full preview's handler is called here. Mono reads
-    ''' the file natively, by its full path: the one that has a "\" in a folder box turned to "/".
+    ''' follows only asynchronous loads, so the full preview's handler is called here. Mono's loader
+    ''' is native and gets the full path, in which a "\" from a folder box has become "/".
     ''' </summary>
     Private Sub ShowCover(ByVal picture As PictureBox, ByVal file As String)
         picture.Load(Path.GetFullPath(file))
