@@ -477,6 +477,7 @@ Public Class Form1
         GameList.SelectedIndex = 0
         games.Clear()
         Dim game As GameSettings = Nothing
+        Dim ranges As Dictionary(Of String, Integer()) = Choices()
         Try
             For Each line As String In File.ReadAllLines(path)
                 Dim eq As Integer = line.IndexOf("="c)
@@ -495,7 +496,7 @@ Public Class Form1
                         game.time = DateTime.ParseExact(value, TimeFormat, Globalization.CultureInfo.InvariantCulture)
                     ElseIf field.FieldType Is GetType(Boolean) Then
                         field.SetValue(game, value = "1")
-                    ElseIf Choices.ContainsKey(field.Name) AndAlso (CInt(value) < Choices(field.Name)(0) OrElse CInt(value) >= Choices(field.Name)(1)) Then
+                    ElseIf ranges.ContainsKey(field.Name) AndAlso (CInt(value) < ranges(field.Name)(0) OrElse CInt(value) >= ranges(field.Name)(1)) Then
                         Throw New ArgumentException(strings(3))
                     Else
                         field.SetValue(game, Convert.ChangeType(value, field.FieldType, Globalization.CultureInfo.InvariantCulture))
