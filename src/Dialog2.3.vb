@@ -337,7 +337,7 @@ Partial Public Class Dialog2
             If Not File.Exists(loc) Then loc = Path.Combine(Application.StartupPath, "languages\coverswiz.cdb")
             If Not File.Exists(loc) Then loc = Path.Combine(Application.StartupPath, "cdbs\coverswiz.cdb")
             If File.Exists(loc) Then
-                Dim reader As New StreamReader(loc)
+                Using reader As New StreamReader(loc)
                 Dim line As String = reader.ReadLine
                 While line IsNot Nothing
                     ' Escaped pairs become placeholders before the '#' comment strip and the '|'
@@ -363,8 +363,8 @@ Partial Public Class Dialog2
                             text = ""
                         End If
                         If id.StartsWith("strings") Then
-                            Dim index As Integer = Integer.Parse(id.Substring(7))
-                            If index >= 0 AndAlso index < strings.Length Then strings(index) = value.Trim(""""c)
+                            Dim index As Integer
+                            If Integer.TryParse(id.Substring(7), index) AndAlso index >= 0 AndAlso index < strings.Length Then strings(index) = value.Trim(""""c)
                         ElseIf Not id.StartsWith("F") Then
                             Dim con As Control = findControl(id, Me)
                             If con IsNot Nothing Then
@@ -376,7 +376,7 @@ Partial Public Class Dialog2
                     End If
                     line = reader.ReadLine
                 End While
-                reader.Close()
+                End Using
             End If
             fallback_2d = True
         End If

@@ -60,7 +60,7 @@ Public Class Dialog4
                 strngFilename = Path.Combine(Application.StartupPath, "cdbs\update.cdb")
             End If
             If File.Exists(strngFilename) Then
-                Dim objReader As New System.IO.StreamReader(strngFilename)
+                Using objReader As New System.IO.StreamReader(strngFilename)
                 Dim line As String = objReader.ReadLine()
                 Do Until line Is Nothing
                     ' allow for some weird chars
@@ -91,8 +91,7 @@ Public Class Dialog4
                             btext = ""
                         End If
                         If fname.StartsWith("strings") Then
-                            i = Integer.Parse(fname.Substring(7))
-                            If i >= 0 AndAlso i < strings.Length Then
+                            If Integer.TryParse(fname.Substring(7), i) AndAlso i >= 0 AndAlso i < strings.Length Then
                                 ' Quotes let a string keep leading or trailing spaces that the
                                 ' trims above remove.
                                 strings(i) = ttip.Trim(""""c)
@@ -111,7 +110,7 @@ Public Class Dialog4
                     End If
                     line = objReader.ReadLine()
                 Loop
-                objReader.Close()
+                End Using
             End If
         End If
         loaded = True

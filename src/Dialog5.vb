@@ -47,7 +47,7 @@ Public Class Dialog5
             If Not File.Exists(fname) Then fname = IO.Path.Combine(Application.StartupPath, "cdbs\menuwiz.cdb")
 
             If File.Exists(fname) Then
-                Dim sr As StreamReader = New StreamReader(fname)
+                Using sr As StreamReader = New StreamReader(fname)
                 Dim text As String = sr.ReadLine
                 Dim i1 As Integer
                 Dim i2 As Integer
@@ -89,12 +89,12 @@ Public Class Dialog5
                         End If
                         Dim ctrl As Control
                         If name.StartsWith("strings") Then
-                            ' A name such as "strings3" replaces entry 3. An index outside the
-                            ' array is ignored.
-                            Dim idx As Integer = Integer.Parse(name.Substring(7))
+                            ' A name such as "strings3" replaces entry 3. A name with no number
+                            ' after "strings", or an index outside the array, is ignored.
+                            Dim idx As Integer
                             ' Surrounding double quotes are stripped so a value can keep leading
                             ' or trailing spaces.
-                            If idx >= 0 AndAlso idx < strings.Length Then strings(idx) = text2.Trim(""""c)
+                            If Integer.TryParse(name.Substring(7), idx) AndAlso idx >= 0 AndAlso idx < strings.Length Then strings(idx) = text2.Trim(""""c)
                         ElseIf Not name.StartsWith("F") Then
 
                             ' Find the control
@@ -114,7 +114,7 @@ Public Class Dialog5
                     text = sr.ReadLine
                 Loop
 
-                sr.Close()
+                End Using
 
             End If
 
@@ -157,7 +157,7 @@ Public Class Dialog5
             window_base.Controls.Add( _
                 New DisplayButton2(324, 256, 24, 24, TO_gui_text_color_button, DisplayButton2.DBType.standard, "<", if_button))
             window_base.Controls.Add( _
-                New DisplayButton2(556, 256, 24, 24, TO_gui_text_color_button, DisplayButton2.DBType.standard, ">", if_button))
+                New DisplayButton2(552, 256, 24, 24, TO_gui_text_color_button, DisplayButton2.DBType.standard, ">", if_button))
 
 
             w2.Controls.Add( _
@@ -376,11 +376,17 @@ Public Class Dialog5
         ' The theme browser starts in base\themes, which is created if it is missing.
         Dim dir = IO.Path.Combine(tb_base.Text, "themes")
         ' Check if the directory exists - if not, create it
-        If Not System.IO.Directory.Exists(dir) AndAlso System.IO.Directory.CreateDirectory(dir) Is Nothing Then
-            ' If the directory wasn't created properly
+        Try
+            If Not System.IO.Directory.Exists(dir) AndAlso System.IO.Directory.CreateDirectory(dir) Is Nothing Then
+                ' If the directory wasn't created properly
+                MsgBox(String.Format(strings(4), dir))
+                Exit Sub
+            End If
+        Catch ex As Exception
+            ' CreateDirectory throws when the folder cannot be made.
             MsgBox(String.Format(strings(4), dir))
             Exit Sub
-        End If
+        End Try
 
         ' Set the browser directory
         FolderBrowserDialog.SelectedPath = dir
@@ -420,8 +426,8 @@ Public Class Dialog5
 
             image = Image.FromStream(mstream)
 
-            If Not PictureBox1.Image Is Nothing Then
-                PictureBox1.Image.Dispose()
+            If Not PictureBox1.BackgroundImage Is Nothing Then
+                PictureBox1.BackgroundImage.Dispose()
             End If
 
             PictureBox1.BackgroundImage = image

@@ -47,7 +47,7 @@ Class DisplayButton
     Public Overrides Sub Display(ByRef e As Windows.Forms.PaintEventArgs, ByVal xoff As Integer, ByVal yoff As Integer)
         ' Returning on zero width also keeps the divisions by Me.Width below from ever dividing by
         ' zero. The row's size decides, since Mono keeps a control at least 1x1.
-        If Not Me.Visible OrElse optbut.w <= 0 OrElse optbut.h <= 0 Then
+        If Not Me.Visible OrElse optbut Is Nothing OrElse optbut.w <= 0 OrElse optbut.h <= 0 Then
             Return
         End If
         Dim sf As New Drawing.StringFormat(StringFormatFlags.NoWrap Or StringFormatFlags.NoClip)
@@ -55,7 +55,7 @@ Class DisplayButton
         sf.LineAlignment = StringAlignment.Center
         ' The captions are inside this block too, so without an image and a positive state count
         ' only child items get drawn.
-        If ifile IsNot Nothing AndAlso ifile.image IsNot Nothing AndAlso (Integer.Parse(ifile.tb_states.Text) > 0) Then
+        If ifile IsNot Nothing AndAlso ifile.image IsNot Nothing AndAlso (Val(ifile.tb_states.Text) > 0) Then
 
             Dim imgatt As New Imaging.ImageAttributes
             Dim colmat As New Imaging.ColorMatrix
@@ -110,6 +110,7 @@ Class DisplayButton
                             matrix.Translate(CSng(-(Me.Left + xoff + (Me.Width \ 2))), CSng(-(Me.Top + yoff + (Me.Height \ 2))))
                             ' Matrix is a reference type, so the caption uses this same transform
                             ' object.
+                            midamatrix.Dispose()
                             midamatrix = matrix
 
                         Case DBstate.checkedhover
@@ -217,10 +218,17 @@ Class DisplayButton
                 bs.Dispose()
             End If
 
-            e.Graphics.DrawString(Text & tx, Dialog5.fonty, New Drawing.SolidBrush(optbut.colc1), New Rectangle(Me.Left + xoff, Me.Top + yoff, Me.Width, Me.Height), sf)
+            Using bs As New Drawing.SolidBrush(optbut.colc1)
+                e.Graphics.DrawString(Text & tx, Dialog5.fonty, bs, New Rectangle(Me.Left + xoff, Me.Top + yoff, Me.Width, Me.Height), sf)
+            End Using
             ' Restoring here keeps the zoom and flip off the child items drawn next.
             e.Graphics.Transform = shift
+            imgatt.Dispose()
+            matrix.Dispose()
+            midamatrix.Dispose()
+            shift.Dispose()
         End If
+        sf.Dispose()
         MyBase.Display(e, xoff, yoff)
     End Sub
 

@@ -46,9 +46,9 @@ Class DisplayButton2
             centerformat.Alignment = StringAlignment.Center
             centerformat.LineAlignment = StringAlignment.Center
 
-            ' The states box must hold an integer. Zero or less skips the image and the text, but
-            ' the base Display still runs.
-            If ifile IsNot Nothing AndAlso ifile.image IsNot Nothing AndAlso Integer.Parse(ifile.tb_states.Text) > 0 Then
+            ' A states box without a count above zero skips the image and the text, but the base
+            ' Display still runs.
+            If ifile IsNot Nothing AndAlso ifile.image IsNot Nothing AndAlso Val(ifile.tb_states.Text) > 0 Then
                 Dim col As New System.Drawing.Imaging.ImageAttributes
                 Dim ColorMat As New System.Drawing.Imaging.ColorMatrix
                 ' The transforms start from the one the item is drawn with, which under Mono moves
@@ -100,6 +100,7 @@ Class DisplayButton2
 
                                 ' Both names now refer to one Matrix, so the text zooms with the
                                 ' button.
+                                matrix2.Dispose()
                                 matrix2 = matrix1
                             Case DBstate.checkedhover
                                 Dim minus As Boolean = False
@@ -194,12 +195,19 @@ Class DisplayButton2
                     e.Graphics.DrawString(Text & buttontext, Dialog5.fonty, colb, New Rectangle(Left + xoff + 0, Top + yoff + 1, Width, Height), centerformat)
                     colb.Dispose()
                 End If
-                e.Graphics.DrawString(Text & buttontext, Dialog5.fonty, New SolidBrush(optbut.colc1), New Rectangle(Left + xoff, Top + yoff, Width, Height), centerformat)
+                Using colb As New SolidBrush(optbut.colc1)
+                    e.Graphics.DrawString(Text & buttontext, Dialog5.fonty, colb, New Rectangle(Left + xoff, Top + yoff, Width, Height), centerformat)
+                End Using
 
                 ' Restores the transform so the zoom and turn do not reach the base drawing.
                 e.Graphics.Transform = shift
+                col.Dispose()
+                matrix1.Dispose()
+                matrix2.Dispose()
+                shift.Dispose()
 
             End If
+            centerformat.Dispose()
             MyBase.Display(e, xoff, yoff)
         End If
 

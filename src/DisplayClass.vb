@@ -48,7 +48,7 @@ Class DisplayWindow
 			' gives 8x8 corners, top and bottom edges 184 wide, and side edges 84 tall. Width and
 			' Height should be at least half the image size so the stretched parts stay
 			' non-negative.
-			If ifile IsNot Nothing AndAlso ifile.image IsNot Nothing AndAlso Integer.Parse(ifile.tb_states.Text) > 0 Then
+			If ifile IsNot Nothing AndAlso ifile.image IsNot Nothing AndAlso Val(ifile.tb_states.Text) > 0 Then
 				'top sides
 				e.Graphics.DrawImage(ifile.image, New Rectangle(Left + xoff, Top + yoff, ifile.image.Width \ 4, ifile.image.Height \ 4), 0, 0, ifile.image.Width \ 4, ifile.image.Height \ 4, GraphicsUnit.Pixel, col)
 				e.Graphics.DrawImage(ifile.image, New Rectangle(Left + xoff + (ifile.image.Width \ 4), Top + yoff, Width - (ifile.image.Width \ 2), ifile.image.Height \ 4), ifile.image.Width \ 4, 0, ifile.image.Width \ 2, ifile.image.Height \ 4, GraphicsUnit.Pixel, col)
@@ -65,6 +65,7 @@ Class DisplayWindow
 				e.Graphics.DrawImage(ifile.image, New Rectangle(Left + xoff + Width - (ifile.image.Width \ 4), Top + yoff + Height - (ifile.image.Height \ 4), ifile.image.Width \ 4, ifile.image.Height \ 4), (ifile.image.Width * 3) \ 4, (ifile.image.Height * 3) \ 4, ifile.image.Width \ 4, ifile.image.Height \ 4, GraphicsUnit.Pixel, col)
 
 			End If
+			col.Dispose()
 			MyBase.Display(e, xoff, yoff)   'draw children
 		End If
 	End Sub
@@ -118,9 +119,12 @@ Class DisplayText
 				e.Graphics.DrawString(Text, Dialog5.fonty, colb, New Rectangle(Left + xoff + 0, Top + yoff + 1, Width, Height), centerformat)
 				colb.Dispose()
 			End If
-			e.Graphics.DrawString(Text, Dialog5.fonty, New SolidBrush(optbut.colc1), New Rectangle(Left + xoff, Top + yoff, Width, Height), centerformat)
+			Using colb As New SolidBrush(optbut.colc1)
+				e.Graphics.DrawString(Text, Dialog5.fonty, colb, New Rectangle(Left + xoff, Top + yoff, Width, Height), centerformat)
+			End Using
 
 			MyBase.Display(e, xoff, yoff)
 		End If
+		centerformat.Dispose()
 	End Sub
 End Class

@@ -56,7 +56,7 @@ Public Class Form2
             If Not File.Exists(fname) Then fname = IO.Path.Combine(Application.StartupPath, "languages\layoutwiz.cdb")
             If Not File.Exists(fname) Then fname = IO.Path.Combine(Application.StartupPath, "cdbs\layoutwiz.cdb")
             If File.Exists(fname) Then
-                Dim sr As StreamReader = New StreamReader(fname)
+                Using sr As StreamReader = New StreamReader(fname)
                 Dim text As String = sr.ReadLine
                 Dim i1 As Integer, i2 As Integer
                 Do While Not text Is Nothing
@@ -80,8 +80,8 @@ Public Class Form2
                             text = ""
                         End If
                         If name.StartsWith("strings") Then
-                            Dim idx As Integer = Integer.Parse(name.Substring(7))
-                            If idx >= 0 AndAlso idx < strings.Length Then strings(idx) = text2.Trim(""""c)
+                            Dim idx As Integer
+                            If Integer.TryParse(name.Substring(7), idx) AndAlso idx >= 0 AndAlso idx < strings.Length Then strings(idx) = text2.Trim(""""c)
                         ElseIf Not name.StartsWith("F") Then
                             Dim ctrl As Control = findControl(name, Me)
                             If Not ctrl Is Nothing Then
@@ -92,7 +92,7 @@ Public Class Form2
                     End If
                     text = sr.ReadLine
                 Loop
-                sr.Close()
+                End Using
             End If
         End If
         loaded = True

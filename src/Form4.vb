@@ -138,6 +138,8 @@ Public Class Form4
                     ' Drawing into a 32bppArgb bitmap resizes the image and converts its pixel
                     ' format in one step.
                     temp_g.DrawImage(Img, 0, 0, new_width, 480)
+                    temp_g.Dispose()
+                    Img.Dispose()
                     temp_bm.Save(SaveFileDialog1.FileName, ImageFormat.Png)
                     If Not PictureBox1.Image Is Nothing Then
                         If Wid_nat.Checked Then bg_w = PictureBox1.Image.Width
@@ -164,6 +166,8 @@ Public Class Form4
                     temp_bm = New Bitmap(new_width, 480, PixelFormat.Format32bppArgb)
                     temp_g = Graphics.FromImage(temp_bm)
                     temp_g.DrawImage(Img, 0, 0, new_width, 480)
+                    temp_g.Dispose()
+                    Img.Dispose()
                     temp_bm.Save(SaveFileDialog1.FileName, ImageFormat.Png)
                     If Not PictureBox1.Image Is Nothing Then
                         If Wid_nat.Checked Then bg_w = PictureBox1.Image.Width
@@ -185,6 +189,8 @@ Public Class Form4
                     temp_bm = New Bitmap(640, 480, PixelFormat.Format32bppArgb)
                     temp_g = Graphics.FromImage(temp_bm)
                     temp_g.DrawImage(Img, 0, 0, 640, 480)
+                    temp_g.Dispose()
+                    Img.Dispose()
                     temp_bm.Save(SaveFileDialog1.FileName, ImageFormat.Png)
                     If Not PictureBox1.Image Is Nothing Then
                         If Wid_nat.Checked Then bg_w = PictureBox1.Image.Width
@@ -695,6 +701,8 @@ Public Class Form4
                 End If
 
                 ol_bm.Save(Txt_ol.Text)
+                ol_g.Dispose()
+                ol_bm.Dispose()
             End If
         Catch excep As Exception
             MsgBox(strings(3) & excep.Message)
@@ -1606,7 +1614,7 @@ Public Class Form4
                 ' skip them, and are restored after splitting. A plain \ in the texts becomes a
                 ' line break. For example, But_Exit|Exit Wizard|Close sets both the tooltip and
                 ' the caption of But_Exit.
-                Dim reader As New IO.StreamReader(iniPath)
+                Using reader As New IO.StreamReader(iniPath)
                 str = reader.ReadLine()
                 While Not str Is Nothing
                     str = str.Replace("%%", "{p}").Replace("%\", "{b}").Replace("%|", "{v}").Replace("%#", "{h}")
@@ -1633,12 +1641,11 @@ Public Class Form4
                         End If
                         If field.StartsWith("strings") Then
                             Dim i As Integer
-                            ' The text after "strings" must parse as an integer. Entry N takes the
-                            ' tooltip column with surrounding double quotes removed, so spaces
-                            ' inside quotes survive the trim. Indexes outside the array are
-                            ' ignored.
-                            i = Int32.Parse(field.Substring(7))
-                            If i >= 0 AndAlso i < strings.Length Then
+                            ' The text after "strings" is the index N; one that is no integer is
+                            ' ignored. Entry N takes the tooltip column with surrounding double
+                            ' quotes removed, so spaces inside quotes survive the trim. Indexes
+                            ' outside the array are ignored.
+                            If Int32.TryParse(field.Substring(7), i) AndAlso i >= 0 AndAlso i < strings.Length Then
                                 strings(i) = tipText.Trim(""""c)
                             End If
                         ElseIf Not field.StartsWith("F") Then
@@ -1659,7 +1666,7 @@ Public Class Form4
                     End If
                     str = reader.ReadLine()
                 End While
-                reader.Close()
+                End Using
             End If
         End If
         loaded = True

@@ -321,12 +321,11 @@ Public Class OptionColor
         If Form1.ColorDialog1.ShowDialog() = Windows.Forms.DialogResult.OK Then
             cb.Checked = True
             ' Switching to full mode first means the picked RGB is not replaced by the black,
-            ' white or automatic values.
+            ' white or automatic values. The dialog's colours are opaque, so alpha stays as set.
             radf.Checked = True
             nudr.Value = Form1.ColorDialog1.Color.R
             nudg.Value = Form1.ColorDialog1.Color.G
             nudb.Value = Form1.ColorDialog1.Color.B
-            nuda.Value = Form1.ColorDialog1.Color.A
         End If
     End Sub
 

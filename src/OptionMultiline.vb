@@ -51,7 +51,7 @@ Public Class OptionMultiline
     Public Sub TransferOver()
         If (Me.override IsNot Nothing) Then
             cb.Checked = Me.override.cb.Checked
-            text_.Text = DirectCast(Me.override, OptionText).text_.Text
+            text_.Text = DirectCast(Me.override, OptionMultiline).text_.Text
         End If
     End Sub
     Private Sub text_TextChanged(ByVal sender As Object, ByVal e As EventArgs) Handles text_.TextChanged

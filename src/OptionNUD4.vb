@@ -159,9 +159,9 @@ Public Class OptionNUD4
         If zeroed Then
             If nudw.Value > 0 Then
                 ' zeroed flips before each assignment, so the handler call that assignment
-                ' triggers does nothing.
+                ' triggers does nothing. A width of 320 or more, as read from a file, is kept.
                 zeroed = False
-                nudw.Value = 320
+                nudw.Value = Math.Max(nudw.Value, 320D)
                 If last_h > 10 Then
                     nudh.Value = last_h
                 Else

@@ -34,18 +34,18 @@ Public Class OptionPartition
         ' Matching ignores case. A type name takes the single digit after it, e.g. "fat2" selects
         ' index 3 with number 2.
         optvalue = optvalue.ToLower
-        If optvalue.StartsWith("wbfs") AndAlso IsNumeric(optvalue.Substring(4, 1)) Then
+        If optvalue.StartsWith("wbfs") AndAlso IsNumeric(Mid(optvalue, 5, 1)) Then
             ' The index is set before the number so the type's Maximum already applies; a WBFS
             ' number above 4 throws.
             combo.SelectedIndex = 2
             nud.Value = CDec(optvalue.Substring(4, 1))
-        ElseIf optvalue.StartsWith("fat") AndAlso IsNumeric(optvalue.Substring(3, 1)) Then
+        ElseIf optvalue.StartsWith("fat") AndAlso IsNumeric(Mid(optvalue, 4, 1)) Then
             combo.SelectedIndex = 3
             nud.Value = CDec(optvalue.Substring(3, 1))
-        ElseIf optvalue.StartsWith("ntfs") AndAlso IsNumeric(optvalue.Substring(4, 1)) Then
+        ElseIf optvalue.StartsWith("ntfs") AndAlso IsNumeric(Mid(optvalue, 5, 1)) Then
             combo.SelectedIndex = 4
             nud.Value = CDec(optvalue.Substring(4, 1))
-        ElseIf optvalue.StartsWith("ext") AndAlso IsNumeric(optvalue.Substring(3, 1)) Then
+        ElseIf optvalue.StartsWith("ext") AndAlso IsNumeric(Mid(optvalue, 4, 1)) Then
             combo.SelectedIndex = 5
             nud.Value = CDec(optvalue.Substring(3, 1))
         ElseIf optvalue.Equals("ask") Then

@@ -62,7 +62,7 @@ Public Class OptionText
         If quotes Then
             ' The length limit applies to the text inside the quotes. For example, "abc" with its
             ' quotes is 5 characters and is checked as 3.
-            If Not (optvalue.StartsWith("""") AndAlso optvalue.EndsWith("""")) Then
+            If optvalue.Length < 2 OrElse Not (optvalue.StartsWith("""") AndAlso optvalue.EndsWith("""")) Then
                 Throw New OptionException(10) 'not quoted as it ought
             End If
             If optvalue.Length - 2 > text_.MaxLength Then Throw New OptionException(errno) 'rejected

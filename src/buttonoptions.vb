@@ -500,12 +500,11 @@ Public Class buttonoptions
             ' button; this line marks it instead.
             activebutton.cb.Checked = True
             ' Switching to full first stores colr1 as full and unlocks the channels before the
-            ' picked values arrive.
+            ' picked values arrive; alpha stays as set.
             radf1.Checked = True
             nudr1.Value = Form1.ColorDialog1.Color.R
             nudg1.Value = Form1.ColorDialog1.Color.G
             nudb1.Value = Form1.ColorDialog1.Color.B
-            nuda1.Value = Form1.ColorDialog1.Color.A
         End If
     End Sub
 
@@ -519,7 +518,6 @@ Public Class buttonoptions
             nudr2.Value = Form1.ColorDialog1.Color.R
             nudg2.Value = Form1.ColorDialog1.Color.G
             nudb2.Value = Form1.ColorDialog1.Color.B
-            nuda2.Value = Form1.ColorDialog1.Color.A
         End If
     End Sub
 
@@ -532,7 +530,6 @@ Public Class buttonoptions
             nudr3.Value = Form1.ColorDialog1.Color.R
             nudg3.Value = Form1.ColorDialog1.Color.G
             nudb3.Value = Form1.ColorDialog1.Color.B
-            nuda3.Value = Form1.ColorDialog1.Color.A
         End If
     End Sub
 

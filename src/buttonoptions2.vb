@@ -438,39 +438,36 @@ Public Class buttonoptions2
         ' unchanged.
         Form1.ColorDialog1.Color = Color.FromArgb(nuda1.Value, nudr1.Value, nudg1.Value, nudb1.Value)
         If Form1.ColorDialog1.ShowDialog = Windows.Forms.DialogResult.OK Then
-            activebutton.cb.Checked = True
+            If Not activebutton Is Nothing Then activebutton.cb.Checked = True
             ' Switch to full before copying the picked values. A preset radio that was still
             ' checked would otherwise keep the spinners disabled, and checking it later would
-            ' overwrite them.
+            ' overwrite them. The dialog's colours are opaque, so alpha stays as set.
             radf1.Checked = True
             nudr1.Value = Form1.ColorDialog1.Color.R
             nudg1.Value = Form1.ColorDialog1.Color.G
             nudb1.Value = Form1.ColorDialog1.Color.B
-            nuda1.Value = Form1.ColorDialog1.Color.A
         End If
     End Sub
 
     Private Sub but2_Click(sender As System.Object, e As System.EventArgs) Handles but2.Click
         Form1.ColorDialog1.Color = Color.FromArgb(nuda2.Value, nudr2.Value, nudg2.Value, nudb2.Value)
         If Form1.ColorDialog1.ShowDialog = Windows.Forms.DialogResult.OK Then
-            activebutton.cb.Checked = True
+            If Not activebutton Is Nothing Then activebutton.cb.Checked = True
             radf2.Checked = True
             nudr2.Value = Form1.ColorDialog1.Color.R
             nudg2.Value = Form1.ColorDialog1.Color.G
             nudb2.Value = Form1.ColorDialog1.Color.B
-            nuda2.Value = Form1.ColorDialog1.Color.A
         End If
     End Sub
 
     Private Sub but3_Click(sender As System.Object, e As System.EventArgs) Handles but3.Click
         Form1.ColorDialog1.Color = Color.FromArgb(nuda3.Value, nudr3.Value, nudg3.Value, nudb3.Value)
         If Form1.ColorDialog1.ShowDialog = Windows.Forms.DialogResult.OK Then
-            activebutton.cb.Checked = True
+            If Not activebutton Is Nothing Then activebutton.cb.Checked = True
             radf3.Checked = True
             nudr3.Value = Form1.ColorDialog1.Color.R
             nudg3.Value = Form1.ColorDialog1.Color.G
             nudb3.Value = Form1.ColorDialog1.Color.B
-            nuda3.Value = Form1.ColorDialog1.Color.A
         End If
     End Sub
 End Class

@@ -43,7 +43,7 @@ Public Class Dialog1
 
 
             If IO.File.Exists(loc) Then
-                Dim reader As New IO.StreamReader(loc)
+                Using reader As New IO.StreamReader(loc)
 
                 Dim line As String = reader.ReadLine
 
@@ -77,10 +77,10 @@ Public Class Dialog1
                         End If
 
                         If id.StartsWith("strings") Then
-                            ' "strings3" gives index 3; a suffix that is not an integer throws
-                            ' FormatException out of Load.
-                            Dim index As Integer = Integer.Parse(id.Substring(7))
-                            If index >= 0 AndAlso index < strings.Length Then
+                            ' "strings3" gives index 3; a suffix that is not an integer is
+                            ' ignored.
+                            Dim index As Integer
+                            If Integer.TryParse(id.Substring(7), index) AndAlso index >= 0 AndAlso index < strings.Length Then
                                 ' Surrounding double quotes are removed, so a quoted value can
                                 ' keep leading or trailing spaces.
                                 strings(index) = value.Trim(""""c)
@@ -101,7 +101,7 @@ Public Class Dialog1
                     line = reader.ReadLine
                 End While
 
-                reader.Close()
+                End Using
             End If
         End If
         loaded = True
@@ -217,7 +217,7 @@ Public Class profile
         If Not (obj IsNot Nothing AndAlso (TypeOf obj Is String OrElse TypeOf obj Is profile)) Then Return False
 
         ' Comparison ignores case, so "Main" matches "main".
-        Dim other As String = CStr(obj).ToLower
+        Dim other As String = obj.ToString.ToLower
         Return new_name.ToLower.Equals(other)
     End Function
 

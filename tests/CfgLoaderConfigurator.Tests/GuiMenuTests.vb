@@ -77,4 +77,27 @@ Public Class GuiMenuTests
         main.WriteSettings(path, main.ThemeRows(), wiz.WindowColorLines(main.theme_extra))
         Assert.Equal(saved, IO.File.ReadAllLines(path))
     End Sub
+
+    <Fact>
+    Public Sub ColourPickersKeepTheAlphaAndSetThemeSaysWhenNoThemesFolderCanBeMade()
+        Dim main As Form1 = My.MyProject.Forms.Form1
+        main.Show()
+        main.Tabs.SelectedTab = main.ThemeTab
+        main.TO_gui_text_outline.radf.Checked = True
+        main.TO_gui_text_outline.nuda.Value = 128
+        Assert.Equal(1, Accepting(Sub() main.TO_gui_text_outline.but.PerformClick()))
+        Assert.Equal(128D, main.TO_gui_text_outline.nuda.Value)
+        Using wiz As New Dialog5()
+            wiz.Initialise()
+            wiz.Show()
+            wiz.Buttonoptions1.nuda1.Value = 96
+            wiz.Buttonoptions21.nuda1.Value = 64
+            Accepting(Sub() wiz.Buttonoptions1.but1.PerformClick())
+            Accepting(Sub() wiz.Buttonoptions21.but1.PerformClick())
+            Assert.Equal({96, 64}, {CInt(wiz.TO_gui_button_main.colc1.A), CInt(wiz.TO_gui_text_color_menu.colc1.A)})
+
+            wiz.tb_base.Text = IO.Path.GetTempFileName()
+            Assert.Equal(1, Accepting(Sub() wiz.Button3.PerformClick()))
+        End Using
+    End Sub
 End Class

@@ -5,25 +5,6 @@ Public Class OverlayTests
         IO.Directory.CreateDirectory(dir)
     End Sub
 
-    ''' <summary>
-    ''' Clicks the accept button of every modal dialog the code under test shows (message boxes,
-    ''' file dialogs with the file name the code preset) while act runs.
-    ''' </summary>
-    Private Shared Sub Accepting(ByVal act As Action)
-        Dim t As New Timer With {.Interval = 200}
-        AddHandler t.Tick, Sub()
-                               For Each f As Form In Application.OpenForms
-                                   If f.Modal AndAlso f.AcceptButton IsNot Nothing Then
-                                       f.AcceptButton.PerformClick()
-                                       Exit For
-                                   End If
-                               Next
-                           End Sub
-        t.Start()
-        act()
-        t.Stop()
-    End Sub
-
     Private Function Picture(ByVal name As String, ByVal w As Integer, ByVal h As Integer, ByVal c As Color, ByVal fmt As Imaging.ImageFormat) As String
         Dim path As String = IO.Path.Combine(dir, name)
         Using bm As New Bitmap(w, h, Imaging.PixelFormat.Format32bppArgb), g As Graphics = Graphics.FromImage(bm)
