@@ -24,7 +24,7 @@ Public Class Form4
     ''' The buttons image from But_Load_but_Click; Nothing until one is loaded.
     ''' </summary>
     Dim but_image As Image
-    Dim F5 As New Form5
+    Dim instructions As New Form5
     ''' <summary>
     ''' True while the preview is in 640 mode, so leaving that mode undoes the centre-crop shift
     ''' instead of scaling.
@@ -95,7 +95,7 @@ Public Class Form4
     ''' <summary>
     ''' Half-width, in pixels, of the band around each edge that counts as grabbing that edge.
     ''' </summary>
-    Dim REG As Integer = 4
+    Dim edge_band As Integer = 4
     ''' <summary>
     ''' For resize grabs these hold the box width and height at grab time. For move grabs they hold
     ''' the pointer position inside the box.
@@ -295,11 +295,12 @@ Public Class Form4
 
     ''' <summary>
     ''' Hides rather than closes, so box layout, colours and loaded images are still there when the
-    ''' wizard is shown again. The F5 window is hidden too, and its title is set from strings(6).
+    ''' wizard is shown again. The instructions window is hidden too, and its title is set from
+    ''' strings(6).
     ''' </summary>
     Private Sub But_Exit_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles But_Exit.Click
-        F5.Text = strings(6)
-        F5.Hide()
+        instructions.Text = strings(6)
+        instructions.Hide()
         Me.Hide()
     End Sub
 
@@ -314,10 +315,10 @@ Public Class Form4
     End Sub
 
     ''' <summary>
-    ''' Show is modeless, so the wizard stays usable while F5 is open.
+    ''' Show is modeless, so the wizard stays usable while the instructions are open.
     ''' </summary>
     Private Sub But_inst_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles But_inst.Click
-        F5.Show()
+        instructions.Show()
     End Sub
 
     ''' <summary>
@@ -715,180 +716,180 @@ Public Class Form4
     ''' </summary>
     Private Sub PictureBox1_MouseDown(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles PictureBox1.MouseDown
         If e.Button = Windows.Forms.MouseButtons.Left Then
-            ' For each box: NWh is within REG of the left edge, Nh of the top, SEh of the right
-            ' and Sh of the bottom. Sh2 is strictly between left and right, and ESh strictly
-            ' between top and bottom. A hidden box gets all False and cannot be grabbed.
-            Dim covNWh, covNh, covSEh, covSh, covSh2, covESh As Boolean, conNWh, conNh, conSEh, conSh, conSh2, conESh As Boolean, butNWh, butNh, butSEh, butSh, butSh2, butESh As Boolean, butimNWh, butimNh, butimSEh, butimSh, butimSh2, butimESh As Boolean
-            covNWh = If(But_box_cov.Checked AndAlso e.X - rect_cov.Left <= REG AndAlso e.X - rect_cov.Left >= -REG, True, False)
-            covNh = If(But_box_cov.Checked AndAlso e.Y - rect_cov.Top <= REG AndAlso e.Y - rect_cov.Top >= -REG, True, False)
-            covSEh = If(But_box_cov.Checked AndAlso e.X - rect_cov.Right <= REG AndAlso e.X - rect_cov.Right >= -REG, True, False)
-            covSh = If(But_box_cov.Checked AndAlso e.Y - rect_cov.Bottom <= REG AndAlso e.Y - rect_cov.Bottom >= -REG, True, False)
-            covSh2 = If(But_box_cov.Checked AndAlso e.X < rect_cov.Right AndAlso e.X > rect_cov.Left, True, False)
-            covESh = If(But_box_cov.Checked AndAlso e.Y < rect_cov.Bottom AndAlso e.Y > rect_cov.Top, True, False)
-            conNWh = If(But_box_con.Checked AndAlso e.X - rect_con.Left <= REG AndAlso e.X - rect_con.Left >= -REG, True, False)
-            conNh = If(But_box_con.Checked AndAlso e.Y - rect_con.Top <= REG AndAlso e.Y - rect_con.Top >= -REG, True, False)
-            conSEh = If(But_box_con.Checked AndAlso e.X - rect_con.Right <= REG AndAlso e.X - rect_con.Right >= -REG, True, False)
-            conSh = If(But_box_con.Checked AndAlso e.Y - rect_con.Bottom <= REG AndAlso e.Y - rect_con.Bottom >= -REG, True, False)
-            conSh2 = If(But_box_con.Checked AndAlso e.X < rect_con.Right AndAlso e.X > rect_con.Left, True, False)
-            conESh = If(But_box_con.Checked AndAlso e.Y < rect_con.Bottom AndAlso e.Y > rect_con.Top, True, False)
-            butNWh = If(But_box_but.Checked AndAlso e.X - rect_but.Left <= REG AndAlso e.X - rect_but.Left >= -REG, True, False)
-            butNh = If(But_box_but.Checked AndAlso e.Y - rect_but.Top <= REG AndAlso e.Y - rect_but.Top >= -REG, True, False)
-            butSEh = If(But_box_but.Checked AndAlso e.X - rect_but.Right <= REG AndAlso e.X - rect_but.Right >= -REG, True, False)
-            butSh = If(But_box_but.Checked AndAlso e.Y - rect_but.Bottom <= REG AndAlso e.Y - rect_but.Bottom >= -REG, True, False)
-            butSh2 = If(But_box_but.Checked AndAlso e.X < rect_but.Right AndAlso e.X > rect_but.Left, True, False)
-            butESh = If(But_box_but.Checked AndAlso e.Y < rect_but.Bottom AndAlso e.Y > rect_but.Top, True, False)
-            butimNWh = If(But_draw_but.Checked AndAlso e.X - rect_butim.Left <= REG AndAlso e.X - rect_butim.Left >= -REG, True, False)
-            butimNh = If(But_draw_but.Checked AndAlso e.Y - rect_butim.Top <= REG AndAlso e.Y - rect_butim.Top >= -REG, True, False)
-            butimSEh = If(But_draw_but.Checked AndAlso e.X - rect_butim.Right <= REG AndAlso e.X - rect_butim.Right >= -REG, True, False)
-            butimSh = If(But_draw_but.Checked AndAlso e.Y - rect_butim.Bottom <= REG AndAlso e.Y - rect_butim.Bottom >= -REG, True, False)
-            butimSh2 = If(But_draw_but.Checked AndAlso e.X < rect_butim.Right AndAlso e.X > rect_butim.Left, True, False)
-            butimESh = If(But_draw_but.Checked AndAlso e.Y < rect_butim.Bottom AndAlso e.Y > rect_butim.Top, True, False)
+            ' For each box: Left, Top, Right and Bottom are within edge_band of that edge. InX is
+            ' strictly between left and right, and InY strictly between top and bottom. A hidden
+            ' box gets all False and cannot be grabbed.
+            Dim covLeft, covTop, covRight, covBottom, covInX, covInY As Boolean, conLeft, conTop, conRight, conBottom, conInX, conInY As Boolean, butLeft, butTop, butRight, butBottom, butInX, butInY As Boolean, butimLeft, butimTop, butimRight, butimBottom, butimInX, butimInY As Boolean
+            covLeft = But_box_cov.Checked AndAlso e.X - rect_cov.Left <= edge_band AndAlso e.X - rect_cov.Left >= -edge_band
+            covTop = But_box_cov.Checked AndAlso e.Y - rect_cov.Top <= edge_band AndAlso e.Y - rect_cov.Top >= -edge_band
+            covRight = But_box_cov.Checked AndAlso e.X - rect_cov.Right <= edge_band AndAlso e.X - rect_cov.Right >= -edge_band
+            covBottom = But_box_cov.Checked AndAlso e.Y - rect_cov.Bottom <= edge_band AndAlso e.Y - rect_cov.Bottom >= -edge_band
+            covInX = But_box_cov.Checked AndAlso e.X < rect_cov.Right AndAlso e.X > rect_cov.Left
+            covInY = But_box_cov.Checked AndAlso e.Y < rect_cov.Bottom AndAlso e.Y > rect_cov.Top
+            conLeft = But_box_con.Checked AndAlso e.X - rect_con.Left <= edge_band AndAlso e.X - rect_con.Left >= -edge_band
+            conTop = But_box_con.Checked AndAlso e.Y - rect_con.Top <= edge_band AndAlso e.Y - rect_con.Top >= -edge_band
+            conRight = But_box_con.Checked AndAlso e.X - rect_con.Right <= edge_band AndAlso e.X - rect_con.Right >= -edge_band
+            conBottom = But_box_con.Checked AndAlso e.Y - rect_con.Bottom <= edge_band AndAlso e.Y - rect_con.Bottom >= -edge_band
+            conInX = But_box_con.Checked AndAlso e.X < rect_con.Right AndAlso e.X > rect_con.Left
+            conInY = But_box_con.Checked AndAlso e.Y < rect_con.Bottom AndAlso e.Y > rect_con.Top
+            butLeft = But_box_but.Checked AndAlso e.X - rect_but.Left <= edge_band AndAlso e.X - rect_but.Left >= -edge_band
+            butTop = But_box_but.Checked AndAlso e.Y - rect_but.Top <= edge_band AndAlso e.Y - rect_but.Top >= -edge_band
+            butRight = But_box_but.Checked AndAlso e.X - rect_but.Right <= edge_band AndAlso e.X - rect_but.Right >= -edge_band
+            butBottom = But_box_but.Checked AndAlso e.Y - rect_but.Bottom <= edge_band AndAlso e.Y - rect_but.Bottom >= -edge_band
+            butInX = But_box_but.Checked AndAlso e.X < rect_but.Right AndAlso e.X > rect_but.Left
+            butInY = But_box_but.Checked AndAlso e.Y < rect_but.Bottom AndAlso e.Y > rect_but.Top
+            butimLeft = But_draw_but.Checked AndAlso e.X - rect_butim.Left <= edge_band AndAlso e.X - rect_butim.Left >= -edge_band
+            butimTop = But_draw_but.Checked AndAlso e.Y - rect_butim.Top <= edge_band AndAlso e.Y - rect_butim.Top >= -edge_band
+            butimRight = But_draw_but.Checked AndAlso e.X - rect_butim.Right <= edge_band AndAlso e.X - rect_butim.Right >= -edge_band
+            butimBottom = But_draw_but.Checked AndAlso e.Y - rect_butim.Bottom <= edge_band AndAlso e.Y - rect_butim.Bottom >= -edge_band
+            butimInX = But_draw_but.Checked AndAlso e.X < rect_butim.Right AndAlso e.X > rect_butim.Left
+            butimInY = But_draw_but.Checked AndAlso e.Y < rect_butim.Bottom AndAlso e.Y > rect_butim.Top
             ' Every edge and corner of cover, console, buttons image and buttons box is tested, in
             ' that order, before any move. Where boxes overlap, a click near an edge therefore
             ' resizes rather than moves, and the cover box wins ties. PictureBox1_MouseMove picks
             ' cursors in the same order and must stay in step with this.
-            If covNWh And covNh Then
+            If covLeft And covTop Then
                 drag = Dragging.COVNW
                 ' The grab-time size kept here is the ratio the Shift aspect lock holds.
                 offset_x = rect_cov.Width
                 offset_y = rect_cov.Height
-            ElseIf covSEh And covSh Then
+            ElseIf covRight And covBottom Then
                 drag = Dragging.COVSE
                 offset_x = rect_cov.Width
                 offset_y = rect_cov.Height
-            ElseIf covNWh And covSh Then
+            ElseIf covLeft And covBottom Then
                 drag = Dragging.COVSW
                 offset_x = rect_cov.Width
                 offset_y = rect_cov.Height
-            ElseIf covNh And covSEh Then
+            ElseIf covTop And covRight Then
                 drag = Dragging.COVNE
                 offset_x = rect_cov.Width
                 offset_y = rect_cov.Height
-            ElseIf covESh And covNWh Then
+            ElseIf covInY And covLeft Then
                 drag = Dragging.COVW
                 offset_x = rect_cov.Width
                 offset_y = rect_cov.Height
-            ElseIf covESh And covSEh Then
+            ElseIf covInY And covRight Then
                 drag = Dragging.COVE
                 offset_x = rect_cov.Width
                 offset_y = rect_cov.Height
-            ElseIf covSh2 And covNh Then
+            ElseIf covInX And covTop Then
                 drag = Dragging.COVN
                 offset_x = rect_cov.Width
                 offset_y = rect_cov.Height
-            ElseIf covSh2 And covSh Then
+            ElseIf covInX And covBottom Then
                 drag = Dragging.COVS
                 offset_x = rect_cov.Width
                 offset_y = rect_cov.Height
-            ElseIf conNWh And conNh Then
+            ElseIf conLeft And conTop Then
                 drag = Dragging.CONNW
                 offset_x = rect_con.Width
                 offset_y = rect_con.Height
-            ElseIf conSEh And conSh Then
+            ElseIf conRight And conBottom Then
                 drag = Dragging.CONSE
                 offset_x = rect_con.Width
                 offset_y = rect_con.Height
-            ElseIf conNWh And conSh Then
+            ElseIf conLeft And conBottom Then
                 drag = Dragging.CONSW
                 offset_x = rect_con.Width
                 offset_y = rect_con.Height
-            ElseIf conNh And conSEh Then
+            ElseIf conTop And conRight Then
                 drag = Dragging.CONNE
                 offset_x = rect_con.Width
                 offset_y = rect_con.Height
-            ElseIf conESh And conNWh Then
+            ElseIf conInY And conLeft Then
                 drag = Dragging.CONW
                 offset_x = rect_con.Width
                 offset_y = rect_con.Height
-            ElseIf conESh And conSEh Then
+            ElseIf conInY And conRight Then
                 drag = Dragging.CONE
                 offset_x = rect_con.Width
                 offset_y = rect_con.Height
-            ElseIf conSh2 And conNh Then
+            ElseIf conInX And conTop Then
                 drag = Dragging.CONN
                 offset_x = rect_con.Width
                 offset_y = rect_con.Height
-            ElseIf conSh2 And conSh Then
+            ElseIf conInX And conBottom Then
                 drag = Dragging.CONS
                 offset_x = rect_con.Width
                 offset_y = rect_con.Height
-            ElseIf butimNWh And butimNh Then
+            ElseIf butimLeft And butimTop Then
                 drag = Dragging.BUTIMNW
                 offset_x = rect_butim.Width
                 offset_y = rect_butim.Height
-            ElseIf butimSEh And butimSh Then
+            ElseIf butimRight And butimBottom Then
                 drag = Dragging.BUTIMSE
                 offset_x = rect_butim.Width
                 offset_y = rect_butim.Height
-            ElseIf butimNWh And butimSh Then
+            ElseIf butimLeft And butimBottom Then
                 drag = Dragging.BUTIMSW
                 offset_x = rect_butim.Width
                 offset_y = rect_butim.Height
-            ElseIf butimNh And butimSEh Then
+            ElseIf butimTop And butimRight Then
                 drag = Dragging.BUTIMNE
                 offset_x = rect_butim.Width
                 offset_y = rect_butim.Height
-            ElseIf butimESh And butimNWh Then
+            ElseIf butimInY And butimLeft Then
                 drag = Dragging.BUTIMW
                 offset_x = rect_butim.Width
                 offset_y = rect_butim.Height
-            ElseIf butimESh And butimSEh Then
+            ElseIf butimInY And butimRight Then
                 drag = Dragging.BUTIME
                 offset_x = rect_butim.Width
                 offset_y = rect_butim.Height
-            ElseIf butimSh2 And butimNh Then
+            ElseIf butimInX And butimTop Then
                 drag = Dragging.BUTIMN
                 offset_x = rect_butim.Width
                 offset_y = rect_butim.Height
-            ElseIf butimSh2 And butimSh Then
+            ElseIf butimInX And butimBottom Then
                 drag = Dragging.BUTIMS
                 offset_x = rect_butim.Width
                 offset_y = rect_butim.Height
-            ElseIf butNWh And butNh Then
+            ElseIf butLeft And butTop Then
                 drag = Dragging.BUTNW
                 offset_x = rect_but.Width
                 offset_y = rect_but.Height
-            ElseIf butSEh And butSh Then
+            ElseIf butRight And butBottom Then
                 drag = Dragging.BUTSE
                 offset_x = rect_but.Width
                 offset_y = rect_but.Height
-            ElseIf butNWh And butSh Then
+            ElseIf butLeft And butBottom Then
                 drag = Dragging.BUTSW
                 offset_x = rect_but.Width
                 offset_y = rect_but.Height
-            ElseIf butNh And butSEh Then
+            ElseIf butTop And butRight Then
                 drag = Dragging.BUTNE
                 offset_x = rect_but.Width
                 offset_y = rect_but.Height
-            ElseIf butESh And butNWh Then
+            ElseIf butInY And butLeft Then
                 drag = Dragging.BUTW
                 offset_x = rect_but.Width
                 offset_y = rect_but.Height
-            ElseIf butESh And butSEh Then
+            ElseIf butInY And butRight Then
                 drag = Dragging.BUTE
                 offset_x = rect_but.Width
                 offset_y = rect_but.Height
-            ElseIf butSh2 And butNh Then
+            ElseIf butInX And butTop Then
                 drag = Dragging.BUTN
                 offset_x = rect_but.Width
                 offset_y = rect_but.Height
-            ElseIf butSh2 And butSh Then
+            ElseIf butInX And butBottom Then
                 drag = Dragging.BUTS
                 offset_x = rect_but.Width
                 offset_y = rect_but.Height
-            ElseIf covSh2 And covESh Then
+            ElseIf covInX And covInY Then
                 drag = Dragging.COVM
                 offset_x = e.X - rect_cov.Left
                 offset_y = e.Y - rect_cov.Top
-            ElseIf conSh2 And conESh Then
+            ElseIf conInX And conInY Then
                 drag = Dragging.CONM
                 offset_x = e.X - rect_con.Left
                 offset_y = e.Y - rect_con.Top
-            ElseIf butimSh2 And butimESh Then
+            ElseIf butimInX And butimInY Then
                 drag = Dragging.BUTIMM
                 offset_x = e.X - rect_butim.Left
                 offset_y = e.Y - rect_butim.Top
-            ElseIf butSh2 And butESh Then
+            ElseIf butInX And butInY Then
                 drag = Dragging.BUTM
                 offset_x = e.X - rect_but.Left
                 offset_y = e.Y - rect_but.Top
@@ -913,68 +914,68 @@ Public Class Form4
     ''' at the opposite edge, so width and height never go negative.
     ''' </summary>
     Private Sub PictureBox1_MouseMove(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles PictureBox1.MouseMove
-        Dim covNWh, covNh, covSEh, covSh, covSh2, covESh As Boolean, conNWh, conNh, conSEh, conSh, conSh2, conESh As Boolean, butNWh, butNh, butSEh, butSh, butSh2, butESh As Boolean, butimNWh, butimNh, butimSEh, butimSh, butimSh2, butimESh As Boolean
+        Dim covLeft, covTop, covRight, covBottom, covInX, covInY As Boolean, conLeft, conTop, conRight, conBottom, conInX, conInY As Boolean, butLeft, butTop, butRight, butBottom, butInX, butInY As Boolean, butimLeft, butimTop, butimRight, butimBottom, butimInX, butimInY As Boolean
         Select Case drag
             Case Dragging.None
                 'hover over
-                covNWh = If(But_box_cov.Checked AndAlso e.X - rect_cov.Left <= REG AndAlso e.X - rect_cov.Left >= -REG, True, False)
-                covNh = If(But_box_cov.Checked AndAlso e.Y - rect_cov.Top <= REG AndAlso e.Y - rect_cov.Top >= -REG, True, False)
-                covSEh = If(But_box_cov.Checked AndAlso e.X - rect_cov.Right <= REG AndAlso e.X - rect_cov.Right >= -REG, True, False)
-                covSh = If(But_box_cov.Checked AndAlso e.Y - rect_cov.Bottom <= REG AndAlso e.Y - rect_cov.Bottom >= -REG, True, False)
-                covSh2 = If(But_box_cov.Checked AndAlso e.X < rect_cov.Right AndAlso e.X > rect_cov.Left, True, False)
-                covESh = If(But_box_cov.Checked AndAlso e.Y < rect_cov.Bottom AndAlso e.Y > rect_cov.Top, True, False)
-                conNWh = If(But_box_con.Checked AndAlso e.X - rect_con.Left <= REG AndAlso e.X - rect_con.Left >= -REG, True, False)
-                conNh = If(But_box_con.Checked AndAlso e.Y - rect_con.Top <= REG AndAlso e.Y - rect_con.Top >= -REG, True, False)
-                conSEh = If(But_box_con.Checked AndAlso e.X - rect_con.Right <= REG AndAlso e.X - rect_con.Right >= -REG, True, False)
-                conSh = If(But_box_con.Checked AndAlso e.Y - rect_con.Bottom <= REG AndAlso e.Y - rect_con.Bottom >= -REG, True, False)
-                conSh2 = If(But_box_con.Checked AndAlso e.X < rect_con.Right AndAlso e.X > rect_con.Left, True, False)
-                conESh = If(But_box_con.Checked AndAlso e.Y < rect_con.Bottom AndAlso e.Y > rect_con.Top, True, False)
-                butNWh = If(But_box_but.Checked AndAlso e.X - rect_but.Left <= REG AndAlso e.X - rect_but.Left >= -REG, True, False)
-                butNh = If(But_box_but.Checked AndAlso e.Y - rect_but.Top <= REG AndAlso e.Y - rect_but.Top >= -REG, True, False)
-                butSEh = If(But_box_but.Checked AndAlso e.X - rect_but.Right <= REG AndAlso e.X - rect_but.Right >= -REG, True, False)
-                butSh = If(But_box_but.Checked AndAlso e.Y - rect_but.Bottom <= REG AndAlso e.Y - rect_but.Bottom >= -REG, True, False)
-                butSh2 = If(But_box_but.Checked AndAlso e.X < rect_but.Right AndAlso e.X > rect_but.Left, True, False)
-                butESh = If(But_box_but.Checked AndAlso e.Y < rect_but.Bottom AndAlso e.Y > rect_but.Top, True, False)
-                butimNWh = If(But_draw_but.Checked AndAlso e.X - rect_butim.Left <= REG AndAlso e.X - rect_butim.Left >= -REG, True, False)
-                butimNh = If(But_draw_but.Checked AndAlso e.Y - rect_butim.Top <= REG AndAlso e.Y - rect_butim.Top >= -REG, True, False)
-                butimSEh = If(But_draw_but.Checked AndAlso e.X - rect_butim.Right <= REG AndAlso e.X - rect_butim.Right >= -REG, True, False)
-                butimSh = If(But_draw_but.Checked AndAlso e.Y - rect_butim.Bottom <= REG AndAlso e.Y - rect_butim.Bottom >= -REG, True, False)
-                butimSh2 = If(But_draw_but.Checked AndAlso e.X < rect_butim.Right AndAlso e.X > rect_butim.Left, True, False)
-                butimESh = If(But_draw_but.Checked AndAlso e.Y < rect_butim.Bottom AndAlso e.Y > rect_butim.Top, True, False)
+                covLeft = But_box_cov.Checked AndAlso e.X - rect_cov.Left <= edge_band AndAlso e.X - rect_cov.Left >= -edge_band
+                covTop = But_box_cov.Checked AndAlso e.Y - rect_cov.Top <= edge_band AndAlso e.Y - rect_cov.Top >= -edge_band
+                covRight = But_box_cov.Checked AndAlso e.X - rect_cov.Right <= edge_band AndAlso e.X - rect_cov.Right >= -edge_band
+                covBottom = But_box_cov.Checked AndAlso e.Y - rect_cov.Bottom <= edge_band AndAlso e.Y - rect_cov.Bottom >= -edge_band
+                covInX = But_box_cov.Checked AndAlso e.X < rect_cov.Right AndAlso e.X > rect_cov.Left
+                covInY = But_box_cov.Checked AndAlso e.Y < rect_cov.Bottom AndAlso e.Y > rect_cov.Top
+                conLeft = But_box_con.Checked AndAlso e.X - rect_con.Left <= edge_band AndAlso e.X - rect_con.Left >= -edge_band
+                conTop = But_box_con.Checked AndAlso e.Y - rect_con.Top <= edge_band AndAlso e.Y - rect_con.Top >= -edge_band
+                conRight = But_box_con.Checked AndAlso e.X - rect_con.Right <= edge_band AndAlso e.X - rect_con.Right >= -edge_band
+                conBottom = But_box_con.Checked AndAlso e.Y - rect_con.Bottom <= edge_band AndAlso e.Y - rect_con.Bottom >= -edge_band
+                conInX = But_box_con.Checked AndAlso e.X < rect_con.Right AndAlso e.X > rect_con.Left
+                conInY = But_box_con.Checked AndAlso e.Y < rect_con.Bottom AndAlso e.Y > rect_con.Top
+                butLeft = But_box_but.Checked AndAlso e.X - rect_but.Left <= edge_band AndAlso e.X - rect_but.Left >= -edge_band
+                butTop = But_box_but.Checked AndAlso e.Y - rect_but.Top <= edge_band AndAlso e.Y - rect_but.Top >= -edge_band
+                butRight = But_box_but.Checked AndAlso e.X - rect_but.Right <= edge_band AndAlso e.X - rect_but.Right >= -edge_band
+                butBottom = But_box_but.Checked AndAlso e.Y - rect_but.Bottom <= edge_band AndAlso e.Y - rect_but.Bottom >= -edge_band
+                butInX = But_box_but.Checked AndAlso e.X < rect_but.Right AndAlso e.X > rect_but.Left
+                butInY = But_box_but.Checked AndAlso e.Y < rect_but.Bottom AndAlso e.Y > rect_but.Top
+                butimLeft = But_draw_but.Checked AndAlso e.X - rect_butim.Left <= edge_band AndAlso e.X - rect_butim.Left >= -edge_band
+                butimTop = But_draw_but.Checked AndAlso e.Y - rect_butim.Top <= edge_band AndAlso e.Y - rect_butim.Top >= -edge_band
+                butimRight = But_draw_but.Checked AndAlso e.X - rect_butim.Right <= edge_band AndAlso e.X - rect_butim.Right >= -edge_band
+                butimBottom = But_draw_but.Checked AndAlso e.Y - rect_butim.Bottom <= edge_band AndAlso e.Y - rect_butim.Bottom >= -edge_band
+                butimInX = But_draw_but.Checked AndAlso e.X < rect_butim.Right AndAlso e.X > rect_butim.Left
+                butimInY = But_draw_but.Checked AndAlso e.Y < rect_butim.Bottom AndAlso e.Y > rect_butim.Top
                 ' Same priority as MouseDown, so the cursor shows what a click there would grab.
-                If covNWh And covNh Or covSEh And covSh Then
+                If covLeft And covTop Or covRight And covBottom Then
                     PictureBox1.Cursor = Cursors.SizeNWSE
-                ElseIf covNWh And covSh Or covNh And covSEh Then
+                ElseIf covLeft And covBottom Or covTop And covRight Then
                     PictureBox1.Cursor = Cursors.SizeNESW
-                ElseIf covESh And (covNWh Or covSEh) Then
+                ElseIf covInY And (covLeft Or covRight) Then
                     PictureBox1.Cursor = Cursors.SizeWE
-                ElseIf covSh2 And (covNh Or covSh) Then
+                ElseIf covInX And (covTop Or covBottom) Then
                     PictureBox1.Cursor = Cursors.SizeNS
-                ElseIf conNWh And conNh Or conSEh And conSh Then
+                ElseIf conLeft And conTop Or conRight And conBottom Then
                     PictureBox1.Cursor = Cursors.SizeNWSE
-                ElseIf conNWh And conSh Or conNh And conSEh Then
+                ElseIf conLeft And conBottom Or conTop And conRight Then
                     PictureBox1.Cursor = Cursors.SizeNESW
-                ElseIf conESh And (conNWh Or conSEh) Then
+                ElseIf conInY And (conLeft Or conRight) Then
                     PictureBox1.Cursor = Cursors.SizeWE
-                ElseIf conSh2 And (conNh Or conSh) Then
+                ElseIf conInX And (conTop Or conBottom) Then
                     PictureBox1.Cursor = Cursors.SizeNS
-                ElseIf butimNWh And butimNh Or butimSEh And butimSh Then
+                ElseIf butimLeft And butimTop Or butimRight And butimBottom Then
                     PictureBox1.Cursor = Cursors.SizeNWSE
-                ElseIf butimNWh And butimSh Or butimNh And butimSEh Then
+                ElseIf butimLeft And butimBottom Or butimTop And butimRight Then
                     PictureBox1.Cursor = Cursors.SizeNESW
-                ElseIf butimESh And (butimNWh Or butimSEh) Then
+                ElseIf butimInY And (butimLeft Or butimRight) Then
                     PictureBox1.Cursor = Cursors.SizeWE
-                ElseIf butimSh2 And (butimNh Or butimSh) Then
+                ElseIf butimInX And (butimTop Or butimBottom) Then
                     PictureBox1.Cursor = Cursors.SizeNS
-                ElseIf butNWh And butNh Or butSEh And butSh Then
+                ElseIf butLeft And butTop Or butRight And butBottom Then
                     PictureBox1.Cursor = Cursors.SizeNWSE
-                ElseIf butNWh And butSh Or butNh And butSEh Then
+                ElseIf butLeft And butBottom Or butTop And butRight Then
                     PictureBox1.Cursor = Cursors.SizeNESW
-                ElseIf butESh And (butNWh Or butSEh) Then
+                ElseIf butInY And (butLeft Or butRight) Then
                     PictureBox1.Cursor = Cursors.SizeWE
-                ElseIf butSh2 And (butNh Or butSh) Then
+                ElseIf butInX And (butTop Or butBottom) Then
                     PictureBox1.Cursor = Cursors.SizeNS
-                ElseIf covSh2 And covESh Or conSh2 And conESh Or butimSh2 And butimESh Or butSh2 And butESh Then
+                ElseIf covInX And covInY Or conInX And conInY Or butimInX And butimInY Or butInX And butInY Then
                     PictureBox1.Cursor = Cursors.SizeAll
                 Else
                     PictureBox1.Cursor = Cursors.Cross
@@ -1582,11 +1583,9 @@ Public Class Form4
     Private Sub Form4_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Me.Load
         If Not loaded Then
             'compress if too tall
-            Dim scrh As Integer
-            scrh = SystemInformation.WorkingArea.Height
             ' The window is cut to the working-area height and widened by one scrollbar width, so
             ' that with AutoScroll the vertical scrollbar does not cover the picture.
-            If scrh < Me.Bounds.Height Then
+            If SystemInformation.WorkingArea.Height < Me.Bounds.Height Then
                 Me.Size = New System.Drawing.Size(Me.Width + SystemInformation.VerticalScrollBarWidth, SystemInformation.WorkingArea.Height - Me.Bounds.Height + Me.Height)
             End If
 
