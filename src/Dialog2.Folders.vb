@@ -262,9 +262,7 @@ Partial Public Class Dialog2
     Private Sub ButtonDeleteSurplus_Click(sender As Object, e As EventArgs) Handles ButtonDeleteSurplus.Click
         Dim deleteList As Collection = New Collection
         Dim writer As StringWriter = New StringWriter
-        Dim deleteTypes As Collection
-        Dim deleteListFiles As Boolean = False
-        deleteTypes = New Collection
+        Dim deleteNames As New Collection
         For Each box As TextBox In {Path_2D, Path_3D, Path_Disc, Path_Full}
             Dim dir As String = box.Text.Replace("*base*", Path_Base.Text)
             If Directory.Exists(dir) Then
@@ -280,8 +278,8 @@ Partial Public Class Dialog2
                             deleteList.Add(filePath)
                             ' The listing shows each name once, but deleteList still holds every
                             ' copy found across the folders.
-                            If Not deleteTypes.Contains(file_name) Then
-                                deleteTypes.Add(file_name, file_name)
+                            If Not deleteNames.Contains(file_name) Then
+                                deleteNames.Add(file_name, file_name)
                                 writer.WriteLine(file_name)
                             End If
                         End If
@@ -290,7 +288,7 @@ Partial Public Class Dialog2
             End If
         Next
 
-        If deleteTypes.Count = 0 Then
+        If deleteNames.Count = 0 Then
             MsgBox(strings(15))
         Else
             If MsgBox(strings(17) & vbNewLine & writer.ToString(), MsgBoxStyle.OkCancel) = MsgBoxResult.Ok Then

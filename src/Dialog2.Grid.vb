@@ -24,10 +24,10 @@ Partial Class Dialog2
 
             ' A kind is requested only when its checkbox is ticked and either Mode_All is on or
             ' this row has no cover of that kind yet.
-            _types(0) = If(Type_2D.Checked AndAlso (Mode_All.Checked OrElse row.Cells("column_2D").Value = False), True, False)
-            _types(1) = If(Type_3D.Checked AndAlso (Mode_All.Checked OrElse row.Cells("column_3D").Value = False), True, False)
-            _types(2) = If(Type_Disc.Checked AndAlso (Mode_All.Checked OrElse row.Cells("column_disc").Value = False), True, False)
-            _types(3) = If(Type_Full.Checked AndAlso (Mode_All.Checked OrElse row.Cells("column_full").Value = False), True, False)
+            _types(0) = Type_2D.Checked AndAlso (Mode_All.Checked OrElse row.Cells("column_2D").Value = False)
+            _types(1) = Type_3D.Checked AndAlso (Mode_All.Checked OrElse row.Cells("column_3D").Value = False)
+            _types(2) = Type_Disc.Checked AndAlso (Mode_All.Checked OrElse row.Cells("column_disc").Value = False)
+            _types(3) = Type_Full.Checked AndAlso (Mode_All.Checked OrElse row.Cells("column_full").Value = False)
             ' Selecting the row raises SelectionChanged, which refreshes the previews for that
             ' row.
             row.selected = True
@@ -280,10 +280,10 @@ Partial Class Dialog2
             Dim row As DataGridViewRow = games.Rows(e.RowIndex)
             Dim _types(3) As Boolean
 
-            _types(0) = If(Type_2D.Checked AndAlso (Mode_All.Checked OrElse row.Cells("column_2D").Value = False), True, False)
-            _types(1) = If(Type_3D.Checked AndAlso (Mode_All.Checked OrElse row.Cells("column_3D").Value = False), True, False)
-            _types(2) = If(Type_Disc.Checked AndAlso (Mode_All.Checked OrElse row.Cells("column_disc").Value = False), True, False)
-            _types(3) = If(Type_Full.Checked AndAlso (Mode_All.Checked OrElse row.Cells("column_full").Value = False), True, False)
+            _types(0) = Type_2D.Checked AndAlso (Mode_All.Checked OrElse row.Cells("column_2D").Value = False)
+            _types(1) = Type_3D.Checked AndAlso (Mode_All.Checked OrElse row.Cells("column_3D").Value = False)
+            _types(2) = Type_Disc.Checked AndAlso (Mode_All.Checked OrElse row.Cells("column_disc").Value = False)
+            _types(3) = Type_Full.Checked AndAlso (Mode_All.Checked OrElse row.Cells("column_full").Value = False)
             row.Selected = True
             DownloadCovers(row, _types, stw)
 
