@@ -508,7 +508,7 @@ Public Class Dialog5
         PictureBox1.Invalidate()
     End Sub
 
-    Private Sub RadioButton5_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles radnone.CheckedChanged, radbase.CheckedChanged, radpopup.CheckedChanged
+    Private Sub windows_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles radnone.CheckedChanged, radbase.CheckedChanged, radpopup.CheckedChanged
         UpdateControls()
 
     End Sub

@@ -63,7 +63,7 @@ Class DisplayButton
             ' transparent child's background painting to the parent's origin.
             Dim shift As Drawing2D.Matrix = e.Graphics.Transform
             Dim matrix As Drawing2D.Matrix = e.Graphics.Transform
-            Dim midamatrix As Drawing2D.Matrix = e.Graphics.Transform
+            Dim textmatrix As Drawing2D.Matrix = e.Graphics.Transform
             Dim offset As Integer = 0
             ' onstate is the height of one state section in the source image. By default it is
             ' half the image width, which suits the three-slice layout.
@@ -110,8 +110,8 @@ Class DisplayButton
                             matrix.Translate(CSng(-(Me.Left + xoff + (Me.Width \ 2))), CSng(-(Me.Top + yoff + (Me.Height \ 2))))
                             ' Matrix is a reference type, so the caption uses this same transform
                             ' object.
-                            midamatrix.Dispose()
-                            midamatrix = matrix
+                            textmatrix.Dispose()
+                            textmatrix = matrix
 
                         Case DBstate.checkedhover
 
@@ -138,9 +138,9 @@ Class DisplayButton
                             matrix.Translate(CSng(-(Me.Left + xoff + (Me.Width \ 2))), CSng(-(Me.Top + yoff + (Me.Height \ 2))))
                             ' The caption is built from its own matrix, so it zooms but is never
                             ' flipped with the image.
-                            midamatrix.Translate(CSng((Me.Left + xoff + (Me.Width \ 2))), CSng((Me.Top + yoff + (Me.Height \ 2))))
-                            midamatrix.Scale(CSng(1 + optbut.zoom / 100), CSng(1 + optbut.zoom / 100))
-                            midamatrix.Translate(CSng(-(Me.Left + xoff + (Me.Width \ 2))), CSng(-(Me.Top + yoff + (Me.Height \ 2))))
+                            textmatrix.Translate(CSng((Me.Left + xoff + (Me.Width \ 2))), CSng((Me.Top + yoff + (Me.Height \ 2))))
+                            textmatrix.Scale(CSng(1 + optbut.zoom / 100), CSng(1 + optbut.zoom / 100))
+                            textmatrix.Translate(CSng(-(Me.Left + xoff + (Me.Width \ 2))), CSng(-(Me.Top + yoff + (Me.Height \ 2))))
 
                         Case DBstate.checkedinactive, DBstate.uncheckedinactive
                             If sectioncount < 6 Then
@@ -190,7 +190,7 @@ Class DisplayButton
                 End If
             End If
             ' Only the image uses the flip transform; captions switch to the zoom-only transform.
-            e.Graphics.Transform = midamatrix
+            e.Graphics.Transform = textmatrix
 
             ' The shadow goes first at offsets down and right, so the outline and the main text
             ' cover it. With an outline it shifts one more pixel to clear it.
@@ -225,7 +225,7 @@ Class DisplayButton
             e.Graphics.Transform = shift
             imgatt.Dispose()
             matrix.Dispose()
-            midamatrix.Dispose()
+            textmatrix.Dispose()
             shift.Dispose()
         End If
         sf.Dispose()

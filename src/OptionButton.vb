@@ -25,7 +25,7 @@ Public Class OptionButton
     Public Event ValueChanged()
     Public Event FileChanged()
 
-    Public Sub [Raise]()
+    Public Sub Raise()
         RaiseEvent ValueChanged()
     End Sub
 

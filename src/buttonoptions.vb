@@ -42,21 +42,18 @@ Public Class buttonoptions
         Dim col2 As Color = activebutton.colc2
         Dim col3 As Color = activebutton.colc3
 
-        ' Values 1 to 3 select black, white or full. Any other value leaves the current radio as
-        ' it is; set 1 has no alpha-only or off radio.
+        ' Black, white and full select their radio. Any other mode leaves the current radio as it
+        ' is; set 1 has no alpha-only or off radio.
         Select Case activebutton.colr1
 
-            Case 1
+            Case OptionColor.radenum.black
                 radb1.Checked = True
-                Exit Select
 
-            Case 2
+            Case OptionColor.radenum.white
                 radw1.Checked = True
-                Exit Select
 
-            Case 3
+            Case OptionColor.radenum.full
                 radf1.Checked = True
-                Exit Select
 
         End Select
         ' These run after the radio, so the stored colour replaces any preset values the radio
@@ -66,28 +63,23 @@ Public Class buttonoptions
         nudb1.Value = col1.B
         nuda1.Value = col1.A
 
-        ' Values 4 and 5 select alpha-only and off.
+        ' Sets 2 and 3 also have alpha-only and off.
         Select Case activebutton.colr2
 
-            Case 1
+            Case OptionColor.radenum.black
                 radb2.Checked = True
-                Exit Select
 
-            Case 2
+            Case OptionColor.radenum.white
                 radw2.Checked = True
-                Exit Select
 
-            Case 3
+            Case OptionColor.radenum.full
                 radf2.Checked = True
-                Exit Select
 
-            Case 4
+            Case OptionColor.radenum.alpha
                 rada2.Checked = True
-                Exit Select
 
-            Case 5
+            Case OptionColor.radenum.off
                 rado2.Checked = True
-                Exit Select
 
         End Select
         nudr2.Value = col2.R
@@ -97,24 +89,20 @@ Public Class buttonoptions
 
         Select Case activebutton.colr3
 
-            Case 1
+            Case OptionColor.radenum.black
                 radb3.Checked = True
-                Exit Select
 
-            Case 2
+            Case OptionColor.radenum.white
                 radw3.Checked = True
-                Exit Select
 
-            Case 3
+            Case OptionColor.radenum.full
                 radf3.Checked = True
 
-            Case 4
+            Case OptionColor.radenum.alpha
                 rada3.Checked = True
-                Exit Select
 
-            Case 5
+            Case OptionColor.radenum.off
                 rado3.Checked = True
-                Exit Select
 
         End Select
         nudr3.Value = col3.R
@@ -404,10 +392,9 @@ Public Class buttonoptions
         ' G=0, B=255 shows "1000FFFF", since each channel is padded to two hex digits.
         col1.Text = Hex(nudr1.Value).PadLeft(2, "0"c) + Hex(nudg1.Value).PadLeft(2, "0"c) + Hex(nudb1.Value).PadLeft(2, "0"c) + Hex(nuda1.Value).PadLeft(2, "0"c)
         If activebutton IsNot Nothing Then activebutton.colc1 = col1.BackColor
-        ' Comparing the Boolean with 0 is true only when the inner test is False. So black text is
-        ' used unless alpha is at least &H40 and brightness is 0.25 or less; only dark, mostly
-        ' opaque colours get white text.
-        If (col1.BackColor.A >= &H40 AndAlso col1.BackColor.GetBrightness() <= 0.25) = 0 Then
+        ' Black text is used unless alpha is at least &H40 and brightness is 0.25 or less; only
+        ' dark, mostly opaque colours get white text.
+        If Not (col1.BackColor.A >= &H40 AndAlso col1.BackColor.GetBrightness() <= 0.25) Then
             col1.ForeColor = Color.Black
         Else
             col1.ForeColor = Color.White
@@ -455,7 +442,7 @@ Public Class buttonoptions
 
             col2.Text = Hex(nudr2.Value).PadLeft(2, "0"c) + Hex(nudg2.Value).PadLeft(2, "0"c) + Hex(nudb2.Value).PadLeft(2, "0"c) + Hex(nuda2.Value).PadLeft(2, "0"c)
             If activebutton IsNot Nothing Then activebutton.colc2 = col2.BackColor
-            If (col2.BackColor.A >= &H40 AndAlso col2.BackColor.GetBrightness() <= 0.25) = 0 Then
+            If Not (col2.BackColor.A >= &H40 AndAlso col2.BackColor.GetBrightness() <= 0.25) Then
                 col2.ForeColor = Color.Black
             Else
                 col2.ForeColor = Color.White
@@ -476,7 +463,7 @@ Public Class buttonoptions
 
             col3.Text = Hex(nudr3.Value).PadLeft(2, "0"c) + Hex(nudg3.Value).PadLeft(2, "0"c) + Hex(nudb3.Value).PadLeft(2, "0"c) + Hex(nuda3.Value).PadLeft(2, "0"c)
             If activebutton IsNot Nothing Then activebutton.colc3 = col3.BackColor
-            If (col3.BackColor.A >= &H40 AndAlso col3.BackColor.GetBrightness() <= 0.25) = 0 Then
+            If Not (col3.BackColor.A >= &H40 AndAlso col3.BackColor.GetBrightness() <= 0.25) Then
                 col3.ForeColor = Color.Black
             Else
                 col3.ForeColor = Color.White

@@ -90,8 +90,7 @@ Public Class buttonoptions2
         ' buttons must be assigned before the first call. Buttons are matched by reference, and
         ' every other button's rb is cleared, so only one stays selected.
         For i = 0 To buttons.Length - 1
-            If buttons(i) Is sender Then
-            Else
+            If buttons(i) IsNot sender Then
                 buttons(i).rb.Checked = False
             End If
         Next
