@@ -17,9 +17,9 @@ Public Class OptionBase
         Get
             Return opt_name
         End Get
-        Set(ByVal optioname As String)
-            cb.Text = optioname
-            opt_name = optioname
+        Set(ByVal value As String)
+            cb.Text = value
+            opt_name = value
         End Set
     End Property
 

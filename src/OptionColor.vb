@@ -38,9 +38,9 @@ Public Class OptionColor
             If master IsNot Nothing Then
                 ' Automatic contrast needs a master colour to compare against, so the choice is
                 ' hidden without one.
-                rada.Visible() = True
+                rada.Visible = True
             Else
-                rada.Visible() = False
+                rada.Visible = False
             End If
         End Set
 
@@ -97,13 +97,13 @@ Public Class OptionColor
             ' none and off leave the current radio selection unchanged.
             Select Case Value
                 Case radenum.black
-                    radb.Checked() = True
+                    radb.Checked = True
                 Case radenum.white
-                    radw.Checked() = True
+                    radw.Checked = True
                 Case radenum.full
-                    radf.Checked() = True
+                    radf.Checked = True
                 Case radenum.alpha
-                    rada.Checked() = True
+                    rada.Checked = True
             End Select
 
         End Set
@@ -122,17 +122,17 @@ Public Class OptionColor
     Public Overrides Sub ReadOption(ByVal optvalue As String)
         optvalue = optvalue.ToLower
         If optvalue.Equals("black") Then
-            radb.Checked() = True
+            radb.Checked = True
         ElseIf optvalue.Equals("white") Then
-            radw.Checked() = True
+            radw.Checked = True
         ElseIf (master IsNot Nothing) AndAlso (optvalue.Length <= 2) Then
-            rada.Checked() = True
+            rada.Checked = True
             ' Alpha-only form when a master is linked: up to two hex digits, e.g. "80" sets alpha
             ' 128 and leaves RGB to the automatic choice.
             Dim temp As Long = Long.Parse(optvalue, System.Globalization.NumberStyles.HexNumber)
             nuda.Value = temp And &HFF
         ElseIf (optvalue.Length <= 8) Then
-            radf.Checked() = True
+            radf.Checked = True
             ' RRGGBBAA, e.g. "FF000080" gives R 255, G 0, B 0, A 128. Shorter text counts as
             ' left-padded with zeros, so "FF" without a master gives opaque black. Empty text
             ' fails to parse and throws.
@@ -145,7 +145,7 @@ Public Class OptionColor
             Throw New OptionException(OptionException.reasons.BAD_INTVAL)
         End If
         ' Any value read from the file marks the option as set.
-        cb.Checked() = True
+        cb.Checked = True
         ClearDependents()
     End Sub
 
@@ -170,32 +170,32 @@ Public Class OptionColor
 
     Public Sub TransferOver()
         If [override] IsNot Nothing Then
-            cb.Checked() = [override].cb.Checked
+            cb.Checked = [override].cb.Checked
             ' Setting these radios runs their handlers, which may overwrite the channel values.
             ' The values are copied afterwards, so the override's exact RGBA wins.
-            radb.Checked() = CType([override], OptionColor).radb.Checked
-            radw.Checked() = CType([override], OptionColor).radw.Checked
-            radf.Checked() = CType([override], OptionColor).radf.Checked
+            radb.Checked = CType([override], OptionColor).radb.Checked
+            radw.Checked = CType([override], OptionColor).radw.Checked
+            radf.Checked = CType([override], OptionColor).radf.Checked
             ' rada is only shown when a master is linked.
             If master IsNot Nothing Then
-                rada.Checked() = CType([override], OptionColor).rada.Checked
+                rada.Checked = CType([override], OptionColor).rada.Checked
             End If
-            nudr.Value() = CType([override], OptionColor).nudr.Value
-            nudg.Value() = CType([override], OptionColor).nudg.Value
-            nudb.Value() = CType([override], OptionColor).nudb.Value
-            nuda.Value() = CType([override], OptionColor).nuda.Value
+            nudr.Value = CType([override], OptionColor).nudr.Value
+            nudg.Value = CType([override], OptionColor).nudg.Value
+            nudb.Value = CType([override], OptionColor).nudb.Value
+            nuda.Value = CType([override], OptionColor).nuda.Value
         End If
     End Sub
 
 
     Private Sub radb_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles radb.CheckedChanged
 
-        If radb.Checked() Then
+        If radb.Checked Then
             ' Black is stored as 000000FF and all channels are locked.
-            nuda.Value() = 255
-            nudr.Value() = 0
-            nudb.Value() = 0
-            nudg.Value() = 0
+            nuda.Value = 255
+            nudr.Value = 0
+            nudb.Value = 0
+            nudg.Value = 0
             nuda.Enabled = False
             nudr.Enabled = False
             nudg.Enabled = False
@@ -206,12 +206,12 @@ Public Class OptionColor
 
     Private Sub radw_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles radw.CheckedChanged
 
-        If radw.Checked() Then
+        If radw.Checked Then
             ' White is stored as FFFFFFFF and all channels are locked.
-            nuda.Value() = 255
-            nudr.Value() = 255
-            nudb.Value() = 255
-            nudg.Value() = 255
+            nuda.Value = 255
+            nudr.Value = 255
+            nudb.Value = 255
+            nudg.Value = 255
             nuda.Enabled = False
             nudr.Enabled = False
             nudg.Enabled = False
@@ -222,17 +222,17 @@ Public Class OptionColor
 
     Private Sub rada_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles rada.CheckedChanged
 
-        If (master IsNot Nothing) AndAlso rada.Checked() Then
+        If (master IsNot Nothing) AndAlso rada.Checked Then
             ' Integer average of the master's RGB, e.g. (200+200+200)\3 = 200 > 128 gives black.
             ' An average of exactly 128 gives white.
             If (Convert.ToInt64(master.nudr.Value + master.nudb.Value + master.nudg.Value) \ 3) > 128 Then
-                nudr.Value() = 0
-                nudb.Value() = 0
-                nudg.Value() = 0
+                nudr.Value = 0
+                nudb.Value = 0
+                nudg.Value = 0
             Else
-                nudr.Value() = 255
-                nudb.Value() = 255
-                nudg.Value() = 255
+                nudr.Value = 255
+                nudb.Value = 255
+                nudg.Value = 255
             End If
             ' In automatic mode only alpha stays editable; RGB follows the master.
             nuda.Enabled = True
@@ -262,16 +262,16 @@ Public Class OptionColor
         ' Only edits made by the user tick the checkbox. Values set by the radio handlers,
         ' ReadOption or TransferOver do not.
         If nudr.ContainsFocus Or nudg.ContainsFocus Or nudb.ContainsFocus Or nuda.ContainsFocus Then
-            cb.Checked() = True
+            cb.Checked = True
         End If
-        col.BackColor() = Color.FromArgb(Convert.ToInt32(nuda.Value), Convert.ToInt32(nudr.Value), Convert.ToInt32(nudg.Value), Convert.ToInt32(nudb.Value))
-        col.Text() = Hex(nudr.Value).PadLeft(2, "0"c) & Hex(nudg.Value).PadLeft(2, "0"c) & Hex(nudb.Value).PadLeft(2, "0"c) & Hex(nuda.Value).PadLeft(2, "0"c)
+        col.BackColor = Color.FromArgb(Convert.ToInt32(nuda.Value), Convert.ToInt32(nudr.Value), Convert.ToInt32(nudg.Value), Convert.ToInt32(nudb.Value))
+        col.Text = Hex(nudr.Value).PadLeft(2, "0"c) & Hex(nudg.Value).PadLeft(2, "0"c) & Hex(nudb.Value).PadLeft(2, "0"c) & Hex(nuda.Value).PadLeft(2, "0"c)
         ' Swatch text is black only on a fairly opaque, light colour; dark or mostly transparent
         ' swatches get white text.
-        If col.BackColor().A >= 64 AndAlso col.BackColor().GetBrightness() > 0.25 Then
-            col.ForeColor() = Color.Black
+        If col.BackColor.A >= 64 AndAlso col.BackColor.GetBrightness() > 0.25 Then
+            col.ForeColor = Color.Black
         Else
-            col.ForeColor() = Color.White
+            col.ForeColor = Color.White
         End If
 
         ' Each dependent's control is used as an OptionColor. Those in automatic mode are
@@ -280,13 +280,13 @@ Public Class OptionColor
             Dim optcol As OptionColor = dep.cont
             If optcol.rada.Checked Then
                 If (Convert.ToInt64(nudr.Value + nudb.Value + nudg.Value) \ 3) > 128 Then
-                    optcol.nudr.Value() = 0
-                    optcol.nudb.Value() = 0
-                    optcol.nudg.Value() = 0
+                    optcol.nudr.Value = 0
+                    optcol.nudb.Value = 0
+                    optcol.nudg.Value = 0
                 Else
-                    optcol.nudr.Value() = 255
-                    optcol.nudb.Value() = 255
-                    optcol.nudg.Value() = 255
+                    optcol.nudr.Value = 255
+                    optcol.nudb.Value = 255
+                    optcol.nudg.Value = 255
                 End If
             End If
         Next
@@ -297,11 +297,11 @@ Public Class OptionColor
     Public Overrides Sub GoDefault()
         Select Case opt_default
             Case radenum.black
-                radb.Checked() = True
+                radb.Checked = True
             Case radenum.white
-                radw.Checked() = True
+                radw.Checked = True
             Case radenum.full
-                radf.Checked() = True
+                radf.Checked = True
                 ' The radf handler only enables the fields, so the stored defaults set here are
                 ' kept.
                 nudr.Value = opt_default_R
@@ -309,8 +309,8 @@ Public Class OptionColor
                 nudb.Value = opt_default_B
                 nuda.Value = opt_default_A
             Case radenum.alpha
-                rada.Checked() = False 'change present non=white/black status so radiobutton calculates ideal
-                rada.Checked() = True
+                rada.Checked = False 'change present non=white/black status so radiobutton calculates ideal
+                rada.Checked = True
                 nuda.Value = opt_default_A
         End Select
         MyBase.GoDefault()

@@ -7,7 +7,7 @@ Public Class OptionCombo
     Private combo_tip As String
     Private can_edit As ComboBoxStyle = ComboBoxStyle.DropDownList
     Public Event IndexChanged()
-    Public Property a() As Integer
+    Public Property OptionIndex() As Integer
         Get
             Return opt_default
         End Get
@@ -49,7 +49,7 @@ Public Class OptionCombo
             combo.Text = optvalue
         Else
             ' Any answer but No skips the value and leaves the row unchanged.
-            If (Form1.Option_Error(Form1.strings(2)) = MsgBoxResult.No) Then Throw New OptionException(2)
+            If (Form1.Option_Error(Form1.strings(2)) = MsgBoxResult.No) Then Throw New OptionException(OptionException.reasons.parsefailure)
         End If
         ClearDependents()
     End Sub

@@ -4,7 +4,8 @@ Public Class OptionException
     Public errno As Integer
 
     ''' <summary>
-    ''' Codes thrown by OptionButton, valued as the other controls' codes for the same fault.
+    ''' Codes thrown by OptionButton, and by OptionNUD2 and OptionNUD4 for the same faults; each is
+    ''' the index of its message in Form1.strings.
     ''' </summary>
     Public Enum excptenum
         optcolors = 2
@@ -13,7 +14,7 @@ Public Class OptionException
     End Enum
 
     ''' <summary>
-    ''' Codes thrown by OptionButton2 and OptionColor.
+    ''' The code for a value that is not one of the option's choices or cannot be read.
     ''' </summary>
     Public Enum reasons
         parsefailure = 2

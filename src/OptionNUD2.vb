@@ -95,7 +95,7 @@ Public Class OptionNUD2
     End Property
     ''' <summary>
     ''' This code is thrown when the value does not split into exactly two parts. Non-numeric parts
-    ''' always throw code 3.
+    ''' always throw optbadresolution.
     ''' </summary>
     Public Property ErrNum() As Integer
         Get
@@ -162,7 +162,7 @@ Public Class OptionNUD2
                 nud2.Value = vals(1)
                 cb.Checked = True
             Else
-                Throw New OptionException(3)
+                Throw New OptionException(OptionException.excptenum.optbadresolution)
             End If
         Else
             Throw New OptionException(errno)

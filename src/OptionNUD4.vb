@@ -83,11 +83,11 @@ Public Class OptionNUD4
     End Sub
 
     Public Overrides Sub ReadOption(ByVal optvalue As String)
-        ' Chr(44) is a comma, and exactly four numbers are expected, e.g. "20,24,600,408". A
-        ' number outside a box's range throws from the Value setter.
-        Dim arr_str() As String = optvalue.Split(Chr(44))
+        ' Exactly four numbers are expected, e.g. "20,24,600,408". A number outside a box's range
+        ' throws from the Value setter.
+        Dim arr_str() As String = optvalue.Split(","c)
         If arr_str.Length = 4 Then
-            If Not IsNumeric(arr_str(0)) OrElse Not IsNumeric(arr_str(1)) OrElse Not IsNumeric(arr_str(2)) OrElse Not IsNumeric(arr_str(3)) Then Throw New OptionException(3)
+            If Not IsNumeric(arr_str(0)) OrElse Not IsNumeric(arr_str(1)) OrElse Not IsNumeric(arr_str(2)) OrElse Not IsNumeric(arr_str(3)) Then Throw New OptionException(OptionException.excptenum.optbadresolution)
             ' In mid mode the w and h assignments run the pairing handlers below.
             nudx.Value = CDec(arr_str(0))
             nudy.Value = CDec(arr_str(1))
@@ -95,7 +95,7 @@ Public Class OptionNUD4
             nudh.Value = CDec(arr_str(3))
             cb.Checked = True
         Else
-            Throw New OptionException(6)
+            Throw New OptionException(OptionException.excptenum.optwrongnumargs)
         End If
         ClearDependents()
     End Sub

@@ -15,7 +15,7 @@ Public Class OptionPartition
     End Enum
 
     Private opt_default As partition = partition.auto
-    Public Property b() As partition
+    Public Property OptionIndex() As partition
         Get
             Return opt_default
         End Get
@@ -53,7 +53,7 @@ Public Class OptionPartition
         ElseIf optvalue.Equals("auto") Then
             combo.SelectedIndex = 0
         Else
-            Throw New OptionException(2)
+            Throw New OptionException(OptionException.reasons.parsefailure)
         End If
         cb.Checked = True
         ClearDependents()

@@ -9,7 +9,7 @@ Public Class OptionRadio
     Public arrrad() As RadioButton
     Private values() As String
     Private opt_default As Integer
-    Public Property a() As Integer
+    Public Property OptionIndex() As Integer
         Get
             Return opt_default
         End Get
@@ -45,7 +45,7 @@ Public Class OptionRadio
             arrrad(i).Checked = True
         Else
             ' Any answer but No skips the value and leaves the row unchanged.
-            If (Form1.Option_Error(Form1.strings(2)) = MsgBoxResult.No) Then Throw New OptionException(2)
+            If (Form1.Option_Error(Form1.strings(2)) = MsgBoxResult.No) Then Throw New OptionException(OptionException.reasons.parsefailure)
         End If
         ClearDependents()
     End Sub

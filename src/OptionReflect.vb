@@ -47,7 +47,7 @@ Public Class OptionReflect
             Me.cb.Checked = True
         Else
             ' Anything other than one or two comma-separated parts is rejected.
-            Throw New OptionException(2)
+            Throw New OptionException(OptionException.reasons.parsefailure)
         End If
 
         Me.ClearDependents()

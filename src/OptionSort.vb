@@ -2,7 +2,7 @@ Public Class OptionSort
     Inherits OptionBase
 
     Private opt_default As Integer
-    Public Property OptionCombo() As Integer
+    Public Property OptionIndex() As Integer
         Get
             Return opt_default
         End Get
@@ -21,7 +21,7 @@ Public Class OptionSort
     ''' <summary>
     ''' Lowercases the value and splits it at the first "-". For example, "name-desc" selects "name"
     ''' descending, and "name" alone selects "name" ascending. An unknown field throws
-    ''' OptionException(2) and leaves the checkbox and selection unchanged.
+    ''' OptionException(reasons.parsefailure) and leaves the checkbox and selection unchanged.
     ''' </summary>
     Public Overrides Sub ReadOption(ByVal optvalue As String)
 
@@ -62,7 +62,7 @@ Public Class OptionSort
                 radd.Checked = True
             End If
         Else
-            Throw New OptionException(2)
+            Throw New OptionException(OptionException.reasons.parsefailure)
         End If
         ClearDependents()
     End Sub
