@@ -36,7 +36,7 @@ Public Class Form5
                 Dim oneLine As String = sr.ReadLine
 
                 Dim tipname, tiptext, captext As String
-                Dim q, r, delimc As Integer
+                Dim r, delimc As Integer
                 While Not oneLine Is Nothing
                     ' Escaped sequences are swapped for placeholders first so that a literal %# or
                     ' %| survives the comment and field splitting below, and %\ is not turned into
