@@ -13,12 +13,8 @@ Partial Public Class Dialog2
     Friend WithEvents ButtonRemove As System.Windows.Forms.Button
     Friend WithEvents Prog As System.Windows.Forms.ProgressBar
 
-    ''' <summary>
-    ''' Typed As Object rather than Boolean. Under Option Strict On, reading these as a Boolean
-    ''' needs an explicit conversion such as CBool.
-    ''' </summary>
-    Public fallback_2d As Object = False
-    Public fallingback_2d As Object = False
+    Public fallback_2d As Boolean = False
+    Public fallingback_2d As Boolean = False
     ''' <summary>
     ''' Entries use String.Format numbering, so each must get at least as many arguments as its
     ''' highest placeholder. Entry 7 refers to {3} and needs four arguments even though {2} comes
