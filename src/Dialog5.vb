@@ -131,7 +131,7 @@ Public Class Dialog5
             ' it from colp.
             window_base = New DisplayWindow(20, 20, 600, 440, colb, if_window)
 
-            Dim w2 As DisplayWindow = New DisplayWindow(20, 60, 280, 360, colb, if_page)
+            Dim page As DisplayWindow = New DisplayWindow(20, 60, 280, 360, colb, if_page)
 
             window_base.Controls.Add( _
                 New DisplayText(4, 4, 592, 52, "Title Text", TO_gui_text_color_title))
@@ -160,60 +160,60 @@ Public Class Dialog5
                 New DisplayButton2(552, 256, 24, 24, TO_gui_text_color_button, DisplayButton2.DBType.standard, ">", if_button))
 
 
-            w2.Controls.Add( _
+            page.Controls.Add( _
                 New DisplayText(68, 64, 144, 24, "Menu Text", TO_gui_text_color_menu))
-            w2.Controls.Add( _
+            page.Controls.Add( _
                 New DisplayText(68, 96, 144, 24, "Info Text", TO_gui_text_color_info))
 
-            w2.Controls.Add( _
+            page.Controls.Add( _
                 New DisplayButton2(68, 128, 144, 24, TO_gui_text_color_button, DisplayButton2.DBType.standard, "Button", if_button))
-            w2.Controls.Add( _
+            page.Controls.Add( _
                 New DisplayButton2(68, 160, 144, 24, TO_gui_text_color_checkbox, DisplayButton2.DBType.checkbox, "Checkbox", if_checkbox))
-            w2.Controls.Add( _
+            page.Controls.Add( _
                 New DisplayButton2(68, 192, 144, 24, TO_gui_text_color_radio, DisplayButton2.DBType.radio, "Radio 1", if_radio))
-            w2.Controls.Add( _
+            page.Controls.Add( _
                 New DisplayButton2(68, 224, 144, 24, TO_gui_text_color_radio, DisplayButton2.DBType.radio, "Radio 2", if_radio))
 
-            w2.Controls.Add( _
+            page.Controls.Add( _
                 New DisplayButton2(92, 256, 96, 24, TO_gui_text_color_button, DisplayButton2.DBType.list, "List", if_button))
 
-            w2.Controls.Add( _
+            page.Controls.Add( _
                 New DisplayButton2(68, 256, 24, 24, TO_gui_text_color_button, DisplayButton2.DBType.standard, "<", if_button))
-            w2.Controls.Add( _
+            page.Controls.Add( _
                 New DisplayButton2(188, 256, 24, 24, TO_gui_text_color_button, DisplayButton2.DBType.standard, ">", if_button))
 
-            window_base.Controls.Add(w2)
+            window_base.Controls.Add(page)
 
             window_popup = New DisplayWindow(30, 30, 580, 420, colp, if_window)
-            w2 = New DisplayWindow(20, 60, 540, 340, colp, if_page)
+            page = New DisplayWindow(20, 60, 540, 340, colp, if_page)
 
             window_popup.Controls.Add( _
                 New DisplayText(4, 4, 532, 52, "Title Text", TO_gui_text_color_title))
 
 
-            w2.Controls.Add( _
+            page.Controls.Add( _
                 New DisplayText(170, 10, 200, 30, "Menu Text", TO_gui_text_color_menu))
-            w2.Controls.Add( _
+            page.Controls.Add( _
                 New DisplayText(170, 50, 200, 30, "Info Text", TO_gui_text_color_info))
 
-            w2.Controls.Add( _
+            page.Controls.Add( _
                 New DisplayButton2(170, 90, 200, 30, TO_gui_text_color_button, DisplayButton2.DBType.standard, "Button", if_button))
-            w2.Controls.Add( _
+            page.Controls.Add( _
                 New DisplayButton2(170, 130, 200, 30, TO_gui_text_color_checkbox, DisplayButton2.DBType.checkbox, "Checkbox", if_checkbox))
-            w2.Controls.Add( _
+            page.Controls.Add( _
                 New DisplayButton2(170, 170, 200, 30, TO_gui_text_color_radio, DisplayButton2.DBType.radio, "Radio 1", if_radio))
-            w2.Controls.Add( _
+            page.Controls.Add( _
                 New DisplayButton2(170, 210, 200, 30, TO_gui_text_color_radio, DisplayButton2.DBType.radio, "Radio 2", if_radio))
 
-            w2.Controls.Add( _
+            page.Controls.Add( _
                 New DisplayButton2(200, 250, 140, 30, TO_gui_text_color_button, DisplayButton2.DBType.list, "List", if_button))
 
-            w2.Controls.Add( _
+            page.Controls.Add( _
                 New DisplayButton2(170, 250, 30, 30, TO_gui_text_color_button, DisplayButton2.DBType.standard, "<", if_button))
-            w2.Controls.Add( _
+            page.Controls.Add( _
                 New DisplayButton2(340, 250, 30, 30, TO_gui_text_color_button, DisplayButton2.DBType.standard, ">", if_button))
 
-            window_popup.Controls.Add(w2)
+            window_popup.Controls.Add(page)
 
             button_main = New DisplayButton(TO_gui_button_main, DisplayButton.DBType.standard, "Main", if_main)
             PictureBox1.Controls.Add(button_main)
