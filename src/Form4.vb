@@ -1595,12 +1595,11 @@ Public Class Form4
             End If
 
             'language
-            Dim ctrl As Control, iniPath As String, used As Boolean
+            Dim ctrl As Control, iniPath As String
             ' Lookup order: next to the program, then languages\, then cdbs\. The first file that
             ' exists is used.
             iniPath = IO.Path.Combine(Application.StartupPath, "overlaywiz.cdb")
-            used = IO.File.Exists(iniPath)
-            If Not used Then
+            If Not IO.File.Exists(iniPath) Then
                 iniPath = IO.Path.Combine(Application.StartupPath, "languages\overlaywiz.cdb")
             End If
             If Not IO.File.Exists(iniPath) Then
